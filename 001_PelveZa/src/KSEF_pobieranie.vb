@@ -1,0 +1,355 @@
+Imports System.Threading
+Imports PelveZa.DbMigrations.Lib.Common
+Imports PelveZa.DbMigrations.Lib.Services
+Imports Ksef.Invoices.Parsers
+Imports Ksef.Invoices.Parsers.XsdModels.Fa2
+Imports Ksef.Invoices.Services
+Imports Ksef.Invoices.Services.Downloader
+Imports Ksef.Invoices.Services.Helpers
+Imports Ksef.Invoices.Services.Options
+Imports Microsoft.Extensions.DependencyInjection
+Imports Microsoft.Extensions.Logging
+Imports System.Text
+Imports System.Data.SQLite
+Imports CSharpFunctionalExtensions
+Imports System.IO
+
+Public Class KSEF_pobieranie
+    Private _services As IServiceProvider = Nothing
+    Private _cts As CancellationTokenSource = Nothing
+
+    Private SQLiteDBName As String = "PelveZa.dll"
+    Public PathToSQLite As String = Application.StartupPath
+    Private SQLiteFullPath As String = Path.Combine(PathToSQLite, SQLiteDBName)
+    Public DBConnection As String = $"Data Source = {SQLiteFullPath}"
+    Private Sub KSEF_pobieranie_Load(sender As Object, e As EventArgs) Handles Me.Load
+
+        If Month(Now) <> 1 Then
+            uxDateFromField.Value = New Date(Year(Now), Month(Now) - 1, 1)
+        Else
+            uxDateFromField.Value = New Date(Year(Now) - 1, 12, 1)
+        End If
+
+        uxTimeFromField.Format = DateTimePickerFormat.Time
+        uxTimeFromField.ShowUpDown = True
+        uxTimeFromField.Value = New Date(Year(Now), Month(Now), Day(Now), 0, 0, 0)
+
+        uxTimeToField.Format = DateTimePickerFormat.Time
+        uxTimeToField.ShowUpDown = True
+        uxTimeToField.Value = New Date(Year(Now), Month(Now), Day(Now), 23, 59, 59)
+
+        uxDateToField.Value = New Date(Year(Now), Month(Now), 1, 23, 59, 59).AddDays(-1)
+
+        Dim getFirmQuery As String = "select firm_nip, firm_KSeF_env, firm_KSeF_token from Firms"
+        Dim sqlconn As New SQLiteConnection(DBConnection)
+        Dim sqlcomm As New SQLiteCommand(getFirmQuery, sqlconn)
+        sqlconn.Open()
+        Dim reader As SQLiteDataReader = sqlcomm.ExecuteReader()
+        If reader.HasRows Then
+            reader.Read()
+            uxIdentifierField.Text = reader(0).ToString
+            uxIdentifierTypeField.Text = "onip"
+            uxEnvironmentField.Text = reader(1).ToString
+            uxKsefTokenField.Text = reader(2).ToString
+        End If
+        reader.Dispose()
+        sqlconn.Close()
+
+    End Sub
+
+
+    Private Function GetCertificatePath(environment As String) As String
+        GetCertificatePath = ""
+        If environment = "TEST" Then
+            Return ".\Certificates\env_test_publicKey.pem"
+        ElseIf environment = "DEMO" Then
+            Return ".\Certificates\env_demo_publicKey.pem"
+        Else
+            Return ".\Certificates\env_prod_publicKey.pem"
+        End If
+    End Function
+
+    Private Function GetURI(environment As String) As String
+        GetURI = ""
+        If environment = "TEST" Then
+            Return "https://ksef-test.mf.gov.pl/api"
+        ElseIf environment = "DEMO" Then
+            Return "https://ksef-demo.mf.gov.pl/api"
+        Else
+            Return "https://ksef.mf.gov.pl/api"
+        End If
+    End Function
+
+
+    Private Sub DumpInvoices(invoices As IReadOnlyCollection(Of DownloadInvoiceResponse))
+        Dim invoicesDirectory = Directory.CreateDirectory("Invoices")
+        LogSafe("Zapisywanie faktur na dysku")
+        For Each invoiceData As DownloadInvoiceResponse In invoices
+            Dim fileName = String.Format("{0}.xml", invoiceData.Header.KsefReferenceNumber)
+            Dim filePath As String = Path.Combine(invoicesDirectory.FullName, fileName)
+            If Not File.Exists(filePath) Then
+                File.WriteAllText(filePath, invoiceData.Xml, Encoding.UTF8)
+            End If
+        Next
+    End Sub
+
+    Private Sub SaveInvoices(invoices As IReadOnlyCollection(Of DownloadInvoiceResponse))
+        LogSafe("Zapisywanie faktur w bazie")
+
+        For Each invoiceData As DownloadInvoiceResponse In invoices
+
+            Dim parseResult As InvoiceParsingResult(Of Faktura) = XmlParser.Parse(Of Faktura)(invoiceData.Xml)
+            If (parseResult.IsSuccess = False) Then
+                MessageBox.Show(parseResult.ErrorMessage, "Błąd", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Continue For
+            End If
+            Dim invoice_date As String = parseResult.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
+            Dim invDate = Year(invoice_date) & "-" & Format(Month(invoice_date), "00") & "-" & Format(Day(invoice_date), "00") & Mid(invoice_date, 11, 9)
+            Dim invDateSale As String
+            If parseResult.Value.Fa.P_6Specified() = True Then
+                invDateSale = Year(parseResult.Value.Fa.P_6) & "-" & Format(Month(parseResult.Value.Fa.P_6), "00") & "-" & Format(Day(parseResult.Value.Fa.P_6), "00")
+            Else
+                invDateSale = ""
+            End If
+            Dim terminZaplaty As String
+            If parseResult.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
+                For Each myTermin As FakturaFaPlatnoscTerminPlatnosci In parseResult.Value.Fa.Platnosc.TerminPlatnosci
+                    terminZaplaty = Year(myTermin.Termin) & "-" & Format(Month(myTermin.Termin), "00") & "-" & Format(Day(myTermin.Termin), "00")
+                    Exit For
+                Next
+            Else
+                terminZaplaty = ""
+            End If
+            Dim wplacono As String
+            If parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso parseResult.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
+                wplacono = "wiele numerów"
+            ElseIf parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing Then
+                For Each myRachunekBankowy As TRachunekBankowy In parseResult.Value.Fa.Platnosc.RachunekBankowy
+                    wplacono = myRachunekBankowy.NrRB
+                Next
+            Else
+                wplacono = "brak numeru"
+            End If
+            Dim dataZaplaty As String
+            Dim czyWplacono As Integer
+            If parseResult.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
+                dataZaplaty = Year(parseResult.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(parseResult.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(Day(parseResult.Value.Fa.Platnosc.DataZaplaty), "00")
+                If parseResult.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then
+                    dataZaplaty = "zapłacono"
+                    czyWplacono = 1
+                Else
+                    dataZaplaty = ""
+                    czyWplacono = 0
+                End If
+            End If
+
+
+            Dim invSql As String = "insert into Invoices (inv_nr, inv_ksef_id, firm_id, inv_type, inv_XML, 
+                inv_date_download, inv_NIP_wystawcy, inv_date_issue, inv_kontrahent_name,
+                inv_netto, inv_vat, inv_brutto,  inv_kod_waluty, inv_account_nr, inv_due_date, inv_payment_info, inv_date_delivery, inv_description,
+                inv_paid, inv_sent_to_accounting, inv_NKUP)
+                values
+                (@inv_nr, @inv_ksef_id, 1, @inv_type, @inv_XML, datetime('now'), @inv_NIP_wystawcy, @inv_date_issue, @inv_kontrahent_name,
+                @inv_netto, @inv_vat, @inv_brutto, @inv_kod_waluty, @inv_account_nr, @inv_due_date, @inv_payment_info, @inv_date_delivery, '',
+                @inv_paid, 0, 0)"
+
+            Try
+                Using sqlconn As New SQLiteConnection(DBConnection)
+                    Dim sqlcomm As New SQLiteCommand(invSql, sqlconn)
+                    sqlcomm.Parameters.AddWithValue("@inv_nr", If(invoiceData.Header.InvoiceReferenceNumber, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_ksef_id", If(invoiceData.Header.KsefReferenceNumber, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_type", CStr(CInt(invoiceData.Header.InvoiceGroup)))
+                    sqlcomm.Parameters.AddWithValue("@inv_XML", If(invoiceData.Xml, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_NIP_wystawcy", parseResult.Value.Podmiot1.DaneIdentyfikacyjne.NIP.ToString)
+                    sqlcomm.Parameters.AddWithValue("@inv_date_issue", invDate)
+                    sqlcomm.Parameters.AddWithValue("@inv_kontrahent_name", parseResult.Value.Podmiot1.DaneIdentyfikacyjne.Nazwa.ToString)
+                    sqlcomm.Parameters.AddWithValue("@inv_netto", If(invoiceData.Header.net, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_vat", If(invoiceData.Header.vat, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_brutto", If(invoiceData.Header.gross, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_kod_waluty", parseResult.Value.Fa.KodWaluty.ToString)
+                    sqlcomm.Parameters.AddWithValue("@inv_account_nr", If(wplacono, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_due_date", If(terminZaplaty, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_payment_info", If(dataZaplaty, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_date_delivery", invDateSale)
+                    sqlcomm.Parameters.AddWithValue("@inv_paid", czyWplacono)
+                    sqlconn.Open()
+                    sqlcomm.ExecuteNonQuery()
+                    sqlconn.Close()
+                End Using
+
+                Dim myNrWiersza As String
+                Dim myTowarNazwa As String
+                Dim myJM As String
+                Dim myIlosc As Double
+                Dim myCenaNetto As Double
+                Dim myCenaBrutto As Double
+                Dim myKwotaOpustow As Double
+                Dim mySumaNetto As Double
+                Dim mySumaBrutto As Double
+                Dim mySumaVat As Double
+                Dim myStawkaVat As String
+                Dim myVat15 As String
+                Dim myKursWaluty As String, myDataDostawy As String, myGTIN As String, myPKWiU As String,
+                    myCN As String, myPKOB As String, myKwotaAkcyzy As Double, myGTU As String, myProcedura As String
+
+                If parseResult.Value.Fa.FaWiersz.Count > 0 Then
+                    For Each invRows As FakturaFaFaWiersz In parseResult.Value.Fa.FaWiersz
+                        myNrWiersza = invRows.NrWierszaFa
+                        myTowarNazwa = invRows.P_7
+                        myJM = invRows.P_8A
+                        If invRows.P_8BSpecified Then myIlosc = Convert.ToDouble(invRows.P_8B)
+                        If invRows.P_9ASpecified Then myCenaNetto = Convert.ToDouble(invRows.P_9A)
+                        If invRows.P_9BSpecified Then myCenaBrutto = Convert.ToDouble(invRows.P_9B)
+                        If invRows.P_10Specified Then myKwotaOpustow = Convert.ToDouble(invRows.P_10)
+                        If invRows.P_11Specified Then mySumaNetto = Convert.ToDouble(invRows.P_11)
+                        If invRows.P_11ASpecified Then mySumaBrutto = Convert.ToDouble(invRows.P_11A)
+                        If invRows.P_11VatSpecified Then mySumaVat = Convert.ToDouble(invRows.P_11Vat)
+                        myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12, invRows.P_12Specified, Function(p) CStr(CInt(p)))
+                        myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12_Zal_15, invRows.P_12_Zal_15Specified, Function(p) "Tak")
+                        If invRows.KursWalutySpecified Then myKursWaluty = invRows.KursWaluty
+                        If invRows.P_6ASpecified Then myDataDostawy = invRows.P_6A.ToString("yyyy-MM-dd")
+                        myGTIN = invRows.GTIN
+                        myPKWiU = invRows.PKWiU
+                        myCN = invRows.CN
+                        myPKOB = invRows.PKOB
+                        If invRows.KwotaAkcyzySpecified Then myKwotaAkcyzy = Convert.ToDouble(invRows.KwotaAkcyzy)
+                        If invRows.GTUSpecified Then myGTU = invRows.GTU
+                        If invRows.ProceduraSpecified Then myProcedura = invRows.Procedura
+
+                        Dim invRowSql As String = "Insert into invoice_rows 
+                (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
+                inv_row_ilosc, inv_row_cenaJed, inv_row_cenaBrutto,
+                inv_row_KwotaOpustow, inv_row_WartoscTowarow, inv_row_WartoscTowarowBrutto, inv_row_kwotaPodatku, 
+                inv_row_StawkaPodatku, inv_row_zal15, inv_row_KursWaluty, inv_row_DataDostawy, inv_row_gtin, 
+                inv_row_pkwiu, inv_row_cn, inv_row_pkob, inv_row_KwotaAkcyzy, inv_row_GTU, 
+                inv_row_procedura, inv_row_NKUP) values
+                ('" & invoiceData.Header.KsefReferenceNumber & "','" & myNrWiersza & "','" & myTowarNazwa & "','" & myJM & "',
+                '" & myIlosc & "','" & myCenaNetto & "','" & myCenaBrutto & "',
+                '" & myKwotaOpustow & "','" & mySumaNetto & "','" & mySumaBrutto & "','" & mySumaVat & "',
+                '" & myStawkaVat & "','" & myVat15 & "','" & myKursWaluty & "','" & myDataDostawy & "','" & myGTIN & "',
+                '" & myPKWiU & "','" & myCN & "','" & myPKOB & "','" & myKwotaAkcyzy & "','" & myGTU & "',
+                '" & myProcedura & "','0')"
+
+                        Using sqlConn2 As New SQLiteConnection(DBConnection)
+                            Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
+                            sqlConn2.Open()
+                            sqlConn2.Close()
+                        End Using
+                    Next
+                ElseIf parseResult.Value.Fa.Zamowienie IsNot Nothing Then
+                    If parseResult.Value.Fa.Zamowienie.ZamowienieWiersz.Count > 0 Then
+                        For Each invRows As FakturaFaZamowienieZamowienieWiersz In parseResult.Value.Fa.Zamowienie.ZamowienieWiersz
+                            myNrWiersza = invRows.NrWierszaZam
+                            myTowarNazwa = invRows.P_7Z
+                            myJM = invRows.P_8AZ
+                            If invRows.P_8BZSpecified Then myIlosc = Convert.ToDouble(invRows.P_8BZ)
+                            If invRows.P_9AZSpecified Then myCenaNetto = Convert.ToDouble(invRows.P_9AZ)
+                            If invRows.P_11NettoZSpecified Then mySumaNetto = Convert.ToDouble(invRows.P_11NettoZ)
+                            If invRows.P_11VatZSpecified Then mySumaVat = Convert.ToDouble(invRows.P_11VatZ)
+                            myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12Z, invRows.P_12ZSpecified, Function(p) CStr(CInt(p)))
+                            myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12Z_Zal_15, invRows.P_12Z_Zal_15Specified, Function(p) "Tak")
+                            myGTIN = invRows.GTINZ
+                            myPKWiU = invRows.PKWiUZ
+                            myCN = invRows.CNZ
+                            myPKOB = invRows.PKOBZ
+                            If invRows.KwotaAkcyzyZSpecified Then myKwotaAkcyzy = Convert.ToDouble(invRows.KwotaAkcyzyZ)
+                            If invRows.GTUZSpecified Then myGTU = invRows.GTUZ
+                            If invRows.ProceduraZSpecified Then myProcedura = invRows.ProceduraZ
+
+                            Dim invRowSql As String = "Insert into invoice_rows 
+                (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
+                inv_row_ilosc, inv_row_cenaJed, inv_row_cenaBrutto,
+                inv_row_KwotaOpustow, inv_row_WartoscTowarow, inv_row_WartoscTowarowBrutto, inv_row_kwotaPodatku, 
+                inv_row_StawkaPodatku, inv_row_zal15, inv_row_KursWaluty, inv_row_DataDostawy, inv_row_gtin, 
+                inv_row_pkwiu, inv_row_cn, inv_row_pkob, inv_row_KwotaAkcyzy, inv_row_GTU, 
+                inv_row_procedura, inv_row_NKUP) values
+                ('" & invoiceData.Header.KsefReferenceNumber & "','" & myNrWiersza & "','" & myTowarNazwa & "','" & myJM & "',
+                '" & myIlosc & "','" & myCenaNetto & "','" & myCenaBrutto & "',
+                '" & myKwotaOpustow & "','" & mySumaNetto & "','" & mySumaBrutto & "','" & mySumaVat & "',
+                '" & myStawkaVat & "','" & myVat15 & "','" & myKursWaluty & "','" & myDataDostawy & "','" & myGTIN & "',
+                '" & myPKWiU & "','" & myCN & "','" & myPKOB & "','" & myKwotaAkcyzy & "','" & myGTU & "',
+                '" & myProcedura & "','0')"
+
+                            Using sqlConn2 As New SQLiteConnection(DBConnection)
+                                Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
+                                sqlConn2.Open()
+                                sqlConn2.Close()
+                            End Using
+                        Next
+                    End If
+
+                End If
+            Catch ex As Exception
+
+            End Try
+        Next
+    End Sub
+
+    Private Sub LogSafe(message As String)
+        uxLogField.Invoke(New MethodInvoker(Sub() uxLogField.AppendText(String.Format("[{0:yyyy-MM-dd HH:mm:ss}] {1}{2}", System.DateTime.Now, message, Environment.NewLine))))
+    End Sub
+
+    Private Sub DownloadInvoices()
+        If _cts IsNot Nothing Then
+            _cts.Cancel()
+        Else
+            _cts = New CancellationTokenSource()
+            Dim weeksFromLeft = uxDateFromField.Value.Date + uxTimeFromField.Value.TimeOfDay
+            Dim weeksFromRight = uxDateToField.Value.Date + uxTimeToField.Value.TimeOfDay
+
+            Dim invoicesRequest As DownloadInvoicesRequest = New DownloadInvoicesRequest(weeksFromLeft, weeksFromRight, InvoiceDateTypes.Issue)
+            Dim downloader = GetServices().GetRequiredService(Of IKsefInvoicesDownloader)()
+
+            Result.Success().Tap(Sub() LogSafe($"Rozpoczynam pobieranie faktur za okres od {weeksFromLeft:yyyy-MM-dd HH:mm:ss} do {weeksFromRight: yyyy-MM-dd HH:mm:ss}")) _
+                     .BindTry(Function() As Task(Of Result(Of IReadOnlyCollection(Of DownloadInvoiceResponse)))
+                                  Dim ksefSettings = New KsefOptions() With {
+                                                                                .BaseApiUrl = GetURI(uxEnvironmentField.Text),
+                                                                                .AuthIdentifierType = uxIdentifierTypeField.Text,
+                                                                                .AuthIdentifierValue = uxIdentifierField.Text,
+                                                                                .AuthToken = uxKsefTokenField.Text,
+                                                                                .PublicCertificateFilePath = GetCertificatePath(uxEnvironmentField.Text)
+                                                                            }
+
+                                  Return downloader.DownloadInvoices(invoicesRequest, ksefSettings, _cts.Token)
+                              End Function) _
+                    .Tap(Sub(i) LogSafe($"Znaleziono: {i.Count} faktur w zakresie dat od: {weeksFromLeft: yyyy-MM-dd HH: mm :ss} do {weeksFromRight: yyyy-MM-dd}")) _
+                    .Tap(AddressOf DumpInvoices) _
+                    .Tap(AddressOf SaveInvoices) _
+                    .TapError(Sub(err) LogSafe($"Wystąpił błąd podczas pobierania faktur: {err}")) _
+                    .ContinueWith(Function(r)
+                                      If r.IsCanceled Then
+                                          LogSafe("Pobieranie anulowane")
+                                      End If
+                                      _cts = Nothing
+                                      LogSafe("Koniec.")
+                                      Return Task.CompletedTask
+                                  End Function).ConfigureAwait(False)
+        End If
+    End Sub
+
+    Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
+        If Form1.abonament = True Then
+            uxLogField.Clear()
+            DownloadInvoices()
+        Else
+            MsgBox("Brak aktywnego abonamentu. Nie można pobierać faktur.")
+        End If
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Function GetServices() As IServiceProvider
+        If _services Is Nothing Then
+            Directory.SetCurrentDirectory(DirectoryHelpers.GetExecutingAssemblyDirectory())
+
+            _services = New ServiceCollection() _
+                .AddSingleton(Of ILogger(Of IKsefInvoicesDownloader))(New TextBoxLogger(uxLogField)) _
+                .AddKsefInvoicesServices() _
+                .AddPresentation() _
+                .BuildServiceProvider()
+        End If
+        Return _services
+    End Function
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Has no members, so only the type itself is available.
+''' </summary>
+Friend Class Marker
+End Class

@@ -1,0 +1,54 @@
+using System.ComponentModel.DataAnnotations;
+
+namespace Ksef.Invoices.Services.Options
+{
+    /// <summary>
+    /// Settings bound from the "Ksef" configuration section.
+    /// </summary>
+    public sealed class KsefOptions
+    {
+        public static readonly string ConfigurationSectionName = "Ksef";
+
+        [Required]
+        public required string BaseApiUrl { get; init; }
+
+        [Required]
+        public required string AuthIdentifierType { get; init; }
+
+        [Required]
+        public required string AuthIdentifierValue { get; init; }
+
+        [Required]
+        public required string AuthToken { get; init; }
+
+        [Required]
+        public required string PublicCertificateFilePath { get; init; }
+
+        /// <summary>
+        /// The three invoice form values have defaults, so Required only fails if they are set to
+        /// null or empty.
+        /// </summary>
+        [Required]
+        public string InvoiceFormTargetNamespace { get; init; } = "http://crd.gov.pl/wzor/2023/06/29/12648/";
+
+        [Required]
+        public string InvoiceFormSystemCode { get; init; } = "FA (2)";
+
+        [Required]
+        public string InvoiceFormSchemaVersion { get; init; } = "1-0E";
+    }
+
+    internal static class KsefOptionsExtensions
+    {
+        /// <summary>
+        /// Key for the stored session, derived from identifier, token and URL so a change in any
+        /// starts a separate session.
+        /// </summary>
+        public static string ToSessionStoreKey(this KsefOptions options)
+        {
+            // string.GetHashCode is not guaranteed stable across processes or runtimes, so a
+            // stored key may not be found later and collisions are possible.
+            return (options.AuthIdentifierValue + options.AuthToken + options.BaseApiUrl).GetHashCode().ToString();
+        }
+    }
+}
