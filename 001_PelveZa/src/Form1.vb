@@ -260,7 +260,7 @@ CREATE TABLE 'Invoice_rows' (
                     Konfiguracja1.txtLicenseOwner.Text = tlli.MyLicense.OwnerName
 
                     ' Lista addonów czyli info2 w json
-                    Dim Info2Json As Generic.List(Of Addons) = JsonConvert.DeserializeObject(Of Generic.List(Of Addons))(tlli.MyLicense.Info2)
+                    Dim Info2Json As List(Of Addons) = JsonConvert.DeserializeObject(Of List(Of Addons))(tlli.MyLicense.Info2)
                     For Each Item As Addons In Info2Json
                         Dim Key As String = Item.AddonName
                         Select Case Key

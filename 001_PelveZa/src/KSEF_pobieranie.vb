@@ -32,11 +32,11 @@ Public Class KSEF_pobieranie
 
         uxTimeFromField.Format = DateTimePickerFormat.Time
         uxTimeFromField.ShowUpDown = True
-        uxTimeFromField.Value = New Date(Year(Now), Month(Now), Day(Now), 0, 0, 0)
+        uxTimeFromField.Value = New Date(Year(Now), Month(Now), DateAndTime.Day(Now), 0, 0, 0)
 
         uxTimeToField.Format = DateTimePickerFormat.Time
         uxTimeToField.ShowUpDown = True
-        uxTimeToField.Value = New Date(Year(Now), Month(Now), Day(Now), 23, 59, 59)
+        uxTimeToField.Value = New Date(Year(Now), Month(Now), DateAndTime.Day(Now), 23, 59, 59)
 
         uxDateToField.Value = New Date(Year(Now), Month(Now), 1, 23, 59, 59).AddDays(-1)
 
@@ -104,17 +104,17 @@ Public Class KSEF_pobieranie
                 Continue For
             End If
             Dim invoice_date As String = parseResult.Value.Naglowek.DataWytworzeniaFa.ToLocalTime()
-            Dim invDate = Year(invoice_date) & "-" & Format(Month(invoice_date), "00") & "-" & Format(Day(invoice_date), "00") & Mid(invoice_date, 11, 9)
+            Dim invDate = Year(invoice_date) & "-" & Format(Month(invoice_date), "00") & "-" & Format(DateAndTime.Day(invoice_date), "00") & Mid(invoice_date, 11, 9)
             Dim invDateSale As String
             If parseResult.Value.Fa.P_6Specified() = True Then
-                invDateSale = Year(parseResult.Value.Fa.P_6) & "-" & Format(Month(parseResult.Value.Fa.P_6), "00") & "-" & Format(Day(parseResult.Value.Fa.P_6), "00")
+                invDateSale = Year(parseResult.Value.Fa.P_6) & "-" & Format(Month(parseResult.Value.Fa.P_6), "00") & "-" & Format(DateAndTime.Day(parseResult.Value.Fa.P_6), "00")
             Else
                 invDateSale = ""
             End If
             Dim terminZaplaty As String
             If parseResult.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
                 For Each myTermin As FakturaFaPlatnoscTerminPlatnosci In parseResult.Value.Fa.Platnosc.TerminPlatnosci
-                    terminZaplaty = Year(myTermin.Termin) & "-" & Format(Month(myTermin.Termin), "00") & "-" & Format(Day(myTermin.Termin), "00")
+                    terminZaplaty = Year(myTermin.Termin) & "-" & Format(Month(myTermin.Termin), "00") & "-" & Format(DateAndTime.Day(myTermin.Termin), "00")
                     Exit For
                 Next
             Else
@@ -133,7 +133,7 @@ Public Class KSEF_pobieranie
             Dim dataZaplaty As String
             Dim czyWplacono As Integer
             If parseResult.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
-                dataZaplaty = Year(parseResult.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(parseResult.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(Day(parseResult.Value.Fa.Platnosc.DataZaplaty), "00")
+                dataZaplaty = Year(parseResult.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(parseResult.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(parseResult.Value.Fa.Platnosc.DataZaplaty), "00")
                 If parseResult.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then
                     dataZaplaty = "zapłacono"
                     czyWplacono = 1
@@ -297,7 +297,7 @@ Public Class KSEF_pobieranie
             Dim weeksFromLeft = uxDateFromField.Value.Date + uxTimeFromField.Value.TimeOfDay
             Dim weeksFromRight = uxDateToField.Value.Date + uxTimeToField.Value.TimeOfDay
 
-            Dim invoicesRequest As DownloadInvoicesRequest = New DownloadInvoicesRequest(weeksFromLeft, weeksFromRight, InvoiceDateTypes.Issue)
+            Dim invoicesRequest As DownloadInvoicesRequest = New DownloadInvoicesRequest(weeksFromLeft, weeksFromRight, InvoiceDateTypes.InvoicingDate)
             Dim downloader = GetServices().GetRequiredService(Of IKsefInvoicesDownloader)()
 
             Result.Success().Tap(Sub() LogSafe($"Rozpoczynam pobieranie faktur za okres od {weeksFromLeft:yyyy-MM-dd HH:mm:ss} do {weeksFromRight: yyyy-MM-dd HH:mm:ss}")) _

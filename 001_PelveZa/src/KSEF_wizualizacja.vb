@@ -304,8 +304,8 @@ Public Class KSEF_wizualizacja
         If Form1.abonament = True Then
             ' The list is a field kept between clicks. Earlier entries are removed so only rows
             ' ticked now are converted. Only the Sales and Bought types are removed.
-            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Sales)
-            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Bought)
+            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Sell)
+            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Buy)
 
             For Each row In dgvListaFaktur.Rows
                 If row.cells(0).value = 1 Then

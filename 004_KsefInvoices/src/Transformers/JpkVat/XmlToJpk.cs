@@ -1,4 +1,6 @@
+using System;
 using System.Collections.Generic;
+using System.Globalization;
 using System.Linq;
 using Ksef.Invoices.Parsers;
 using Ksef.Invoices.Parsers.XsdModels.Fa2;
@@ -10,6 +12,167 @@ namespace Ksef.Invoices.Transformers.JpkVat;
 
 public static class XmlToJpk
 {
+    /// <summary>
+    /// Where each sale's amounts go: FA (2) P_13_x/P_14_x by rate into the register's K_ fields.
+    /// P_13_8 (outside the country) includes the art. 100 services of P_13_9, as K_11 includes K_12.
+    /// The taxi lump sum (P_13_4), OSS (P_13_5) and reverse charge (P_13_10) have no K_ field here.
+    /// </summary>
+    private static readonly (string Field, Func<FakturaFa, decimal> Amount)[] SaleFields =
+    {
+        ("K_10", fa => fa.P_13_7),
+        ("K_11", fa => fa.P_13_8 + fa.P_13_9),
+        ("K_12", fa => fa.P_13_9),
+        ("K_13", fa => fa.P_13_6_1),
+        ("K_15", fa => fa.P_13_3), ("K_16", fa => fa.P_14_3),
+        ("K_17", fa => fa.P_13_2), ("K_18", fa => fa.P_14_2),
+        ("K_19", fa => fa.P_13_1), ("K_20", fa => fa.P_14_1),
+        ("K_21", fa => fa.P_13_6_2),
+        ("K_22", fa => fa.P_13_6_3),
+        ("SprzedazVAT_Marza", fa => fa.P_13_11),
+    };
+
+    /// <summary>
+    /// A purchase's taxed net and VAT go to the other goods and services (K_42, K_43).
+    /// </summary>
+    private static readonly (string Field, Func<FakturaFa, decimal> Amount)[] PurchaseFields =
+    {
+        ("K_42", fa => fa.P_13_1 + fa.P_13_2 + fa.P_13_3 + fa.P_13_4 + fa.P_13_5),
+        ("K_43", fa => fa.P_14_1 + fa.P_14_2 + fa.P_14_3 + fa.P_14_4 + fa.P_14_5),
+    };
+
+    /// <summary>
+    /// Builds the JPK_V7M (2) of the request's month: invoices that do not parse are logged and left
+    /// out, the rest pass the seller/buyer check below; a sale becomes a SprzedazWiersz, a purchase a
+    /// ZakupWiersz, and the declaration sums the register in whole złoty.
+    /// </summary>
+    public static JpkVatResult<JPK> Fa2ToJpkV7M2(XmlToJpkRequest request)
+    {
+        var errorLog = new List<string>();
+        var parsed = request.Invoices.Select(i => (KsefInvoiceParsedData<Faktura>)i).FilterInvalid(errorLog).ToList();
+        var invoices = parsed.FilterOrLogWrongBuyerOrSeller(request.Nip, errorLog).ToList();
+
+        var now = DateTime.UtcNow;
+        var jpk = new JPK { Podmiot1 = invoices.GetTaxPayer(request.Nip) };
+        jpk.Naglowek.DataWytworzeniaJPK = new DateTime(now.Ticks - now.Ticks % TimeSpan.TicksPerSecond, DateTimeKind.Utc);
+        jpk.Naglowek.NazwaSystemu = "PelveZa";
+        jpk.Naglowek.Rok = request.Year;
+        jpk.Naglowek.Miesiac = (byte)request.Month;
+
+        foreach (var invoice in invoices.Select(i => (i.InvoiceType, Faktura: i.Invoice.Value)))
+        {
+            var seller = invoice.Faktura.Podmiot1.DaneIdentyfikacyjne;
+            var buyer = invoice.Faktura.Podmiot2?.DaneIdentyfikacyjne;
+            var fa = invoice.Faktura.Fa;
+            if (invoice.InvoiceType == KsefInvoiceTypes.Sell)
+            {
+                var row = new JPKEwidencjaSprzedazWiersz
+                {
+                    NrKontrahenta = buyer?.NIP ?? buyer?.NrID ?? "brak",
+                    NazwaKontrahenta = buyer?.Nazwa ?? "brak",
+                    DowodSprzedazy = fa.P_2,
+                    DataWystawienia = fa.P_1,
+                    DataSprzedazy = fa.P_6,
+                    DataSprzedazySpecified = fa.P_6Specified && fa.P_6 != fa.P_1
+                };
+                jpk.Ewidencja.SprzedazWiersz.Add(SetAmounts(row, SaleFields, fa));
+            }
+            else if (invoice.InvoiceType == KsefInvoiceTypes.Buy)
+            {
+                var row = new JPKEwidencjaZakupWiersz
+                {
+                    NrDostawcy = seller.NIP,
+                    NazwaDostawcy = seller.Nazwa,
+                    DowodZakupu = fa.P_2,
+                    DataZakupu = fa.P_1
+                };
+                jpk.Ewidencja.ZakupWiersz.Add(SetAmounts(row, PurchaseFields, fa));
+            }
+        }
+
+        var sales = jpk.Ewidencja.SprzedazWiersz;
+        var purchases = jpk.Ewidencja.ZakupWiersz;
+        Number(sales);
+        Number(purchases);
+        jpk.Ewidencja.SprzedazCtrl = new JPKEwidencjaSprzedazCtrl
+        {
+            LiczbaWierszySprzedazy = (ulong)sales.Count,
+            PodatekNalezny = sales.Sum(r => r.K_16 + r.K_18 + r.K_20 + r.K_24 + r.K_26 + r.K_28 + r.K_30 + r.K_32 + r.K_33 + r.K_34 - r.K_35 - r.K_36)
+        };
+        jpk.Ewidencja.ZakupCtrl = new JPKEwidencjaZakupCtrl
+        {
+            LiczbaWierszyZakupow = (ulong)purchases.Count,
+            PodatekNaliczony = purchases.Sum(r => r.K_43)
+        };
+        FillDeclaration(jpk.Deklaracja.PozycjeSzczegolowe, sales, purchases);
+
+        return JpkVatResult.Success(jpk).WithMessageLog(errorLog);
+    }
+
+    /// <summary>
+    /// P_n is the register's K_n total rounded to whole złoty (half away from zero), written only
+    /// when not zero; the totals P_37, P_38, P_48 and the balance P_51/P_53/P_62 follow their
+    /// descriptions in JPKDeklaracjaPozycjeSzczegolowe.
+    /// </summary>
+    private static void FillDeclaration(JPKDeklaracjaPozycjeSzczegolowe p,
+        IEnumerable<JPKEwidencjaSprzedazWiersz> sales, IEnumerable<JPKEwidencjaZakupWiersz> purchases)
+    {
+        for (var n = 10; n <= 36; n++)
+            SetPosition(p, n, sales.Sum(r => Amount(r, "K_" + n)));
+        for (var n = 40; n <= 47; n++)
+            SetPosition(p, n, purchases.Sum(r => Amount(r, "K_" + n)));
+
+        long Sum(params int[] positions) => positions.Sum(n => Position(p, n));
+        SetPosition(p, 37, Sum(10, 11, 13, 15, 17, 19, 21, 22, 23, 25, 27, 29, 31));
+        p.P_38 = Sum(16, 18, 20, 24, 26, 28, 30, 32, 33, 34) - Sum(35, 36);
+        SetPosition(p, 48, Sum(39, 41, 43, 44, 45, 46, 47));
+        var balance = p.P_38 - Position(p, 48);
+        p.P_51 = Math.Max(balance, 0).ToString(CultureInfo.InvariantCulture);
+        SetPosition(p, 53, Math.Max(-balance, 0));
+        SetPosition(p, 62, Math.Max(-balance, 0));
+    }
+
+    private static T SetAmounts<T>(T row, IEnumerable<(string Field, Func<FakturaFa, decimal> Amount)> fields, FakturaFa fa)
+    {
+        foreach (var (field, amount) in fields)
+        {
+            var value = amount(fa);
+            if (value == 0) continue;
+            typeof(T).GetProperty(field)!.SetValue(row, value);
+            typeof(T).GetProperty(field + "Specified")!.SetValue(row, true);
+        }
+        return row;
+    }
+
+    private static decimal Amount(object row, string field) =>
+        (decimal?)row.GetType().GetProperty(field)?.GetValue(row) ?? 0;
+
+    private static long Position(JPKDeklaracjaPozycjeSzczegolowe p, int n) =>
+        Convert.ToInt64(typeof(JPKDeklaracjaPozycjeSzczegolowe).GetProperty("P_" + n)!.GetValue(p) ?? 0L, CultureInfo.InvariantCulture);
+
+    /// <summary>
+    /// Positions are long with a Specified flag, or text; a zero is left unset.
+    /// </summary>
+    private static void SetPosition(JPKDeklaracjaPozycjeSzczegolowe p, int n, decimal value)
+    {
+        var whole = (long)Math.Round(value, 0, MidpointRounding.AwayFromZero);
+        var property = typeof(JPKDeklaracjaPozycjeSzczegolowe).GetProperty("P_" + n)!;
+        if (whole == 0) return;
+        if (property.PropertyType == typeof(string))
+            property.SetValue(p, whole.ToString(CultureInfo.InvariantCulture));
+        else
+        {
+            property.SetValue(p, whole);
+            typeof(JPKDeklaracjaPozycjeSzczegolowe).GetProperty(property.Name + "Specified")!.SetValue(p, true);
+        }
+    }
+
+    private static void Number(IEnumerable<INumberedItem> rows)
+    {
+        var number = 0;
+        foreach (var row in rows)
+            row.SetNumber((++number).ToString(CultureInfo.InvariantCulture));
+    }
+
     /// <summary>
     /// Converting a KsefInvoiceData to this record parses its XML right away, so each conversion
     /// parses the invoice again.

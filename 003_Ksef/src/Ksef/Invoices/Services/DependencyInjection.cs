@@ -21,12 +21,12 @@ namespace Ksef.Invoices.Services
         {
             // The session store is a singleton so every client shares one open session; the auth
             // header handler must be registered before the authenticated client, which pulls it
-            // into its pipeline.
+            // into its pipeline, and is transient because each pipeline needs its own instance.
             services
                 .AddSingleton<ISessionStore, FileSessionStore>()
                 .AddTransient<IKsefInvoicesDownloader, KsefInvoicesDownloader>()
                 .AddAnonymousRefitClient<IKsefAuthService>()
-                .AddSingleton<KsefAuthHeaderHandler>()
+                .AddTransient<KsefAuthHeaderHandler>()
                 .AddAuthenticatedRefitClient<IKsefInvoicesService>();
 
             return services;

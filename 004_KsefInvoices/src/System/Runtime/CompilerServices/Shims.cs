@@ -14,6 +14,11 @@ namespace System.Runtime.CompilerServices
 	[AttributeUsage(AttributeTargets.Method, AllowMultiple = false, Inherited = false)]
 	internal sealed class ModuleInitializerAttribute : Attribute { }
 
+	/// <summary>
+	/// Required to support records and init-only setters.
+	/// </summary>
+	internal static class IsExternalInit { }
+
 	[ExcludeFromCodeCoverage]
 	[AttributeUsage(AttributeTargets.Class | AttributeTargets.Struct, AllowMultiple = false, Inherited = false)]
 	internal sealed class InterpolatedStringHandlerAttribute : Attribute
