@@ -178,7 +178,8 @@ CREATE TABLE 'Invoice_rows' (
 
     Public Sub ksef_pobieranie_load()
         ' dane pobierane z konfiguracji
-        KseF_pobieranie1.uxEnvironmentField.Text = Konfiguracja1.txtNIP.Text
+        KseF_pobieranie1.uxIdentifierField.Text = Konfiguracja1.txtNIP.Text
+        KseF_pobieranie1.uxEnvironmentField.Text = Konfiguracja1.txtEnv.Text
         KseF_pobieranie1.uxKsefTokenField.Text = Konfiguracja1.txtToken.Text
 
     End Sub

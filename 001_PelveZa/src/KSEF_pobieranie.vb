@@ -71,6 +71,9 @@ Public Class KSEF_pobieranie
 
     Private Function GetURI(environment As String) As String
         GetURI = ""
+        ' The appSettings key KsefApiUrl, when set, replaces the address of every environment.
+        Dim ksefApiUrl As String = Configuration.ConfigurationManager.AppSettings("KsefApiUrl")
+        If Not String.IsNullOrEmpty(ksefApiUrl) Then Return ksefApiUrl
         If environment = "TEST" Then
             Return "https://ksef-test.mf.gov.pl/api"
         ElseIf environment = "DEMO" Then
@@ -134,7 +137,7 @@ Public Class KSEF_pobieranie
             Dim czyWplacono As Integer
             If parseResult.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
                 dataZaplaty = Year(parseResult.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(parseResult.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(parseResult.Value.Fa.Platnosc.DataZaplaty), "00")
-                If parseResult.Value.Fa.Platnosc.DataZaplaty.ToString <> "0001-01-01 00:00:00" Then
+                If parseResult.Value.Fa.Platnosc.DataZaplaty.ToString("yyyy-MM-dd HH:mm:ss") <> "0001-01-01 00:00:00" Then
                     dataZaplaty = "zapłacono"
                     czyWplacono = 1
                 Else
@@ -233,6 +236,7 @@ Public Class KSEF_pobieranie
                         Using sqlConn2 As New SQLiteConnection(DBConnection)
                             Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
                             sqlConn2.Open()
+                            sqlCommand2.ExecuteNonQuery()
                             sqlConn2.Close()
                         End Using
                     Next
@@ -273,6 +277,7 @@ Public Class KSEF_pobieranie
                             Using sqlConn2 As New SQLiteConnection(DBConnection)
                                 Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
                                 sqlConn2.Open()
+                                sqlCommand2.ExecuteNonQuery()
                                 sqlConn2.Close()
                             End Using
                         Next
