@@ -7,7 +7,7 @@ Imports PelveZa
 ''' once per test run with its database in a folder of that run.
 ''' </summary>
 Public Module TheProgram
-    Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "PelveZaTests-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly DataFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "PelveZaTests-" & Guid.NewGuid().ToString("N"))).FullName
 
     Public ReadOnly Property DatabasePath As String = Path.Combine(DataFolder, "PelveZa.dll")
 
@@ -16,7 +16,6 @@ Public Module TheProgram
         Return Run(Function()
                        Dim form = PelveZa.My.MyProject.Forms.Form1
                        If Not form.Visible Then
-                           Directory.CreateDirectory(DataFolder)
                            form.ConnStringSQLite = "Data Source = " & DatabasePath
                            form.KseF_pobieranie1.DBConnection = form.ConnStringSQLite
                            form.Show()
@@ -26,7 +25,11 @@ Public Module TheProgram
     End Function
 
     Public Function Query(sql As String, ParamArray values As Object()) As DataTable
-        Using connection As New SQLiteConnection("Data Source = " & DatabasePath)
+        Return QueryAt(DatabasePath, sql, values)
+    End Function
+
+    Public Function QueryAt(database As String, sql As String, ParamArray values As Object()) As DataTable
+        Using connection As New SQLiteConnection("Data Source = " & database)
             Dim command As New SQLiteCommand(sql, connection)
             For i = 0 To values.Length - 1
                 command.Parameters.AddWithValue("@p" & i, values(i))

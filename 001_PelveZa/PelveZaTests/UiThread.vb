@@ -10,6 +10,7 @@ Imports System.Threading
 Public Module UiThread
     Private host As Control
     Private loopThread As Thread
+    Private ReadOnly unhandled As New Concurrent.ConcurrentQueue(Of Exception)
 
     Private Sub Start()
         If loopThread IsNot Nothing AndAlso loopThread.IsAlive Then Return
@@ -17,6 +18,7 @@ Public Module UiThread
         loopThread = New Thread(Sub()
                                     host = New Control()
                                     host.CreateControl()
+                                    AddHandler Application.ThreadException, Sub(sender, e) unhandled.Enqueue(e.Exception)
                                     ready.Set()
                                     Application.Run()
                                 End Sub) With {.IsBackground = True}
@@ -32,14 +34,23 @@ Public Module UiThread
         End Get
     End Property
 
+    ''' <summary>An exception the program's event handlers let escape fails the test at its next step.</summary>
+    Private Sub ThrowUnhandled()
+        Dim escaped As Exception = Nothing
+        If unhandled.TryDequeue(escaped) Then Throw New InvalidOperationException("The program failed: " & escaped.ToString(), escaped)
+    End Sub
+
     Public Sub Run(action As Action)
         Start()
         host.Invoke(action)
+        ThrowUnhandled()
     End Sub
 
     Public Function Run(Of T)(func As Func(Of T)) As T
         Start()
-        Return CType(host.Invoke(func), T)
+        Dim result = CType(host.Invoke(func), T)
+        ThrowUnhandled()
+        Return result
     End Function
 
     ''' <summary>Starts the action without waiting for it, for one that opens a modal dialog.</summary>

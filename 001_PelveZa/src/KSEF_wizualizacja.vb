@@ -50,8 +50,8 @@ Public Class KSEF_wizualizacja
         ' Wildcards on both sides make an empty filter match every row whose contractor name is
         ' not NULL.
         mycom2.Parameters.AddWithValue("@kontrahentName", "%" & txtKontrahentName.Text & "%")
-        mycom2.Parameters.AddWithValue("@dateFrom", CStr(uxDateFromField.Value))
-        mycom2.Parameters.AddWithValue("@dateTo", CStr(uxDateToField.Value))
+        mycom2.Parameters.AddWithValue("@dateFrom", Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss"))
+        mycom2.Parameters.AddWithValue("@dateTo", Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss"))
         Dim mydat2 As New SQLiteDataAdapter
         Dim mytat2 As New DataTable
 
@@ -300,36 +300,44 @@ Public Class KSEF_wizualizacja
     End Sub
 
     Private Sub Guna2Button3_Click(sender As Object, e As EventArgs) Handles Guna2Button3.Click
-        Dim created As Boolean
         If Form1.abonament = True Then
-            ' The list is a field kept between clicks. Earlier entries are removed so only rows
-            ' ticked now are converted. Only the Sales and Bought types are removed.
-            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Sell)
-            _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Buy)
-
-            For Each row In dgvListaFaktur.Rows
-                If row.cells(0).value = 1 Then
-                    ' The arguments are inv_type (7) and inv_xml (14) from the shifted grid.
-                    _invoiceDataList.Add(New KsefInvoiceData(row.cells(7).value, row.cells(14).value))
-                    created = True
-                End If
-            Next
-
-            If created = True Then
-                RecreateJpkVat()
-                PrepareJPK()
-                SaveJPKV7()
-            Else
-                MsgBox("Nie zaznaczono faktur do konwersji dla Księgowości")
-            End If
-
-            ' This runs whether or not any row was ticked, and it exports by date range, not by
-            ' the ticked rows.
-            ExportJson()
-
+            SendToAccounting()
         Else
             MsgBox("Brak aktywnego abonamentu. Nie można wysłać dokumentów do Księgowości.")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' What the button does with an active subscription: the JPK_V7M of the ticked rows, then the
+    ''' JSON export of the period.
+    ''' </summary>
+    Private Sub SendToAccounting()
+        Dim created As Boolean
+        ' The list is a field kept between clicks. Earlier entries are removed so only rows
+        ' ticked now are converted. Only the Sell and Buy types are removed.
+        _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Sell)
+        _invoiceDataList.RemoveAll(Function(i) i.InvoiceType = KsefInvoiceTypes.Buy)
+
+        For Each row In dgvListaFaktur.Rows
+            If row.cells(0).value = 1 Then
+                ' The arguments are inv_type (7) and inv_xml (14) from the shifted grid.
+                _invoiceDataList.Add(New KsefInvoiceData(row.cells(7).value, row.cells(14).value))
+                created = True
+            End If
+        Next
+
+        If created = True Then
+            RecreateJpkVat()
+            PrepareJPK()
+            SaveJPKV7()
+        Else
+            MsgBox("Nie zaznaczono faktur do konwersji dla Księgowości")
+        End If
+
+        ' This runs whether or not any row was ticked, and it exports by date range, not by
+        ' the ticked rows.
+        ExportJson()
+
     End Sub
 
     Private Sub RecreateJpkVat()
@@ -412,7 +420,7 @@ Public Class KSEF_wizualizacja
         Try
             Using conn = ConnectToSqlite()
                 Dim tabelName As String = "invoices"
-                Dim json As String = conn.TableToJson(tabelName, "where inv_date_issue between  '" & uxDateFromField.Value & "' AND '" & uxDateToField.Value & "'")
+                Dim json As String = conn.TableToJson(tabelName, "where inv_date_issue between  '" & Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss") & "' AND '" & Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss") & "'")
 
                 ' Output shorter than 10 characters is treated as no data and is not written.
                 If String.IsNullOrWhiteSpace(json) OrElse json.Length < 10 Then
