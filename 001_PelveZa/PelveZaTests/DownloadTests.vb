@@ -27,7 +27,7 @@ Public Class DownloadTests
     ''' Saves the firm's NIP, environment and token on the configuration screen, opens the download
     ''' screen for November 2026 and runs its download as Start does with a subscription.
     ''' </summary>
-    Private Function Download(token As String) As String
+    Private Function Download(token As String, Optional pressStartAgain As Boolean = False) As String
         Dim form = MainForm()
         Run(Sub()
                 form.btnKonfiguracja.PerformClick()
@@ -40,6 +40,7 @@ Public Class DownloadTests
                 form.KseF_pobieranie1.uxDateToField.Value = New Date(2026, 11, 30)
                 form.KseF_pobieranie1.uxLogField.Clear()
                 CallPrivate(form.KseF_pobieranie1, "DownloadInvoices")
+                If pressStartAgain Then CallPrivate(form.KseF_pobieranie1, "DownloadInvoices")
             End Sub)
         Assert.True(WaitFor(Function() form.KseF_pobieranie1.uxLogField.Text.Contains("Koniec.")), form.KseF_pobieranie1.uxLogField.Text)
         Return Run(Function() form.KseF_pobieranie1.uxLogField.Text)
@@ -84,5 +85,31 @@ Public Class DownloadTests
         Download(KsefServerFixture.Token)
         Assert.Equal(3, Query("select * from Invoices").Rows.Count)
         Assert.Equal(7, Query("select * from Invoice_rows").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub A_wrong_token_ends_with_the_servers_error()
+        Dim log = Download("ZLY-TOKEN")
+
+        Assert.Matches("Wystąpił błąd podczas pobierania faktur: .*Brak autoryzacji: nieprawidłowy token dla podmiotu 6260181591", log)
+        Assert.DoesNotContain("Znaleziono", log)
+        Assert.EndsWith("Koniec." & Environment.NewLine, log)
+    End Sub
+
+    <Fact>
+    Public Sub The_session_of_one_download_is_reused_by_the_next()
+        Download(KsefServerFixture.Token)
+        Dim log = Download(KsefServerFixture.Token)
+
+        Assert.Contains("Używam zapisanej sesji KSeF", log)
+        Assert.DoesNotContain("Otwieranie sesji KSeF", log)
+        Assert.Contains("Znaleziono: 3 faktur", log)
+    End Sub
+
+    <Fact>
+    Public Sub Pressing_Start_again_cancels_the_download()
+        Dim log = Download(KsefServerFixture.Token, pressStartAgain:=True)
+        Assert.Contains("Pobieranie anulowane", log)
+        Assert.DoesNotContain("Znaleziono", log)
     End Sub
 End Class

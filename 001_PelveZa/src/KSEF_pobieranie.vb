@@ -322,7 +322,8 @@ Public Class KSEF_pobieranie
                     .Tap(AddressOf SaveInvoices) _
                     .TapError(Sub(err) LogSafe($"Wystąpił błąd podczas pobierania faktur: {err}")) _
                     .ContinueWith(Function(r)
-                                      If r.IsCanceled Then
+                                      ' BindTry turns a cancelled download into a failure, so the token is asked too.
+                                      If r.IsCanceled OrElse _cts.IsCancellationRequested Then
                                           LogSafe("Pobieranie anulowane")
                                       End If
                                       _cts = Nothing

@@ -50,7 +50,8 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
 
     /// <summary>
     /// A stored session that the server refuses is deleted and a new one is opened. The clients are
-    /// resolved after the options are set, as their base address is read when they are created.
+    /// resolved after the options are set, as their base address is read when they are created. The
+    /// work continues off the caller's thread.
     /// </summary>
     public async Task<Result<IReadOnlyCollection<DownloadInvoiceResponse>>> DownloadInvoices(
         DownloadInvoicesRequest request, KsefOptions options, CancellationToken cancellationToken)
@@ -63,17 +64,17 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
         if (storedSession.IsSuccess)
         {
             _logger.LogInformation("Używam zapisanej sesji KSeF");
-            var result = await Download(invoicesService, queries, cancellationToken);
+            var result = await Download(invoicesService, queries, cancellationToken).ConfigureAwait(false);
             if (result.IsSuccess)
                 return result;
             _logger.LogWarning("KSeF odrzucił zapisaną sesję: {Error}", result.Error);
             _sessionStore.DeleteSession(storedSession.Value);
         }
 
-        var session = await OpenSession(options, cancellationToken);
+        var session = await OpenSession(options, cancellationToken).ConfigureAwait(false);
         if (session.IsFailure)
             return Result.Failure<IReadOnlyCollection<DownloadInvoiceResponse>>(session.Error);
-        return await Download(invoicesService, queries, cancellationToken);
+        return await Download(invoicesService, queries, cancellationToken).ConfigureAwait(false);
     }
 
     private async Task<Result<KsefSession>> OpenSession(KsefOptions options, CancellationToken cancellationToken)
@@ -89,12 +90,12 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
             }
         };
 
-        var challenge = await Call(() => authService.AuthorisationChallenge(challengeRequest, cancellationToken), cancellationToken);
+        var challenge = await Call(() => authService.AuthorisationChallenge(challengeRequest, cancellationToken), cancellationToken).ConfigureAwait(false);
         if (challenge.IsFailure)
             return Result.Failure<KsefSession>(challenge.Error);
 
         var initRequest = ToInitSessionTokenRequest(options, challenge.Value).Serialize();
-        var init = await Call(() => authService.InitToken(initRequest, cancellationToken), cancellationToken);
+        var init = await Call(() => authService.InitToken(initRequest, cancellationToken), cancellationToken).ConfigureAwait(false);
         if (init.IsFailure)
             return Result.Failure<KsefSession>(init.Error);
 
@@ -148,7 +149,7 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
             for (var page = 0; ; page++)
             {
                 _logger.LogInformation("Wyszukiwanie faktur ({Subject}), strona {Page}", subject.Name, page + 1);
-                var response = await Call(() => service.QueryInvoices(query, PageSize, page, cancellationToken), cancellationToken);
+                var response = await Call(() => service.QueryInvoices(query, PageSize, page, cancellationToken), cancellationToken).ConfigureAwait(false);
                 if (response.IsFailure)
                     return Result.Failure<IReadOnlyCollection<DownloadInvoiceResponse>>(response.Error);
                 headers.AddRange(response.Value.ToInvoicesHeaders(subject));
@@ -161,7 +162,7 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
         foreach (var header in headers)
         {
             _logger.LogInformation("Pobieranie faktury {KsefReferenceNumber}", header.KsefReferenceNumber);
-            var xml = await Call(() => service.GetInvoice(header.KsefReferenceNumber, cancellationToken), cancellationToken);
+            var xml = await Call(() => service.GetInvoice(header.KsefReferenceNumber, cancellationToken), cancellationToken).ConfigureAwait(false);
             if (xml.IsFailure)
                 return Result.Failure<IReadOnlyCollection<DownloadInvoiceResponse>>(xml.Error);
             invoices.Add(new DownloadInvoiceResponse(header, xml.Value));
@@ -177,7 +178,7 @@ internal sealed class KsefInvoicesDownloader : IKsefInvoicesDownloader
     {
         var result = await KsefResponse.From(call,
             onFailure: failure => _logger.LogWarning("KSeF: {Error}", failure.error),
-            cancellationToken: cancellationToken);
+            cancellationToken: cancellationToken).ConfigureAwait(false);
         cancellationToken.ThrowIfCancellationRequested();
         return result.IsSuccess ? Result.Success(result.Value) : Result.Failure<T>(result.Error.ToString());
     }
