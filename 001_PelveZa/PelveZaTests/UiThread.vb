@@ -96,6 +96,11 @@ Public Module UiThread
                             End Function), "no dialog '" & title & "' opened")
     End Sub
 
+    ''' <summary>Clicks a control that has no PerformClick, as the mouse would.</summary>
+    Public Sub ClickOn(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Calls a private member of the program, as its own handlers do.</summary>
     Public Function CallPrivate(target As Object, name As String, ParamArray args As Object()) As Object
         Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)

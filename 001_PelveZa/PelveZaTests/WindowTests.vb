@@ -3,10 +3,6 @@ Imports PelveZa
 
 ''' <summary>The borderless window's own buttons, the tray, the exit and the buy button.</summary>
 Public Class WindowTests
-    Private Shared Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' A window of its own, shown in its normal size first; the window manager the tests run with
     ''' (openbox under Xvfb) applies the states.
@@ -20,11 +16,11 @@ Public Class WindowTests
                        End Function)
         Assert.True(WaitFor(Function() form.Width < Screen.PrimaryScreen.WorkingArea.Width, 10))
 
-        Run(Sub() Click(form.Guna2ControlBox3))
+        Run(Sub() ClickOn(form.Guna2ControlBox3))
         Assert.True(WaitFor(Function() form.Bounds.Size = Screen.PrimaryScreen.WorkingArea.Size, 10), "not maximised")
-        Run(Sub() Click(form.Guna2ControlBox2))
+        Run(Sub() ClickOn(form.Guna2ControlBox2))
         Assert.True(WaitFor(Function() form.WindowState = FormWindowState.Minimized, 10), "not minimised")
-        Run(Sub() Click(form.Guna2ControlBox1))
+        Run(Sub() ClickOn(form.Guna2ControlBox1))
         Assert.True(Run(Function() form.IsDisposed))
     End Sub
 
