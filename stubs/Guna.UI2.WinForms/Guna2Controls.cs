@@ -32,6 +32,24 @@ namespace Guna.UI2.WinForms
         public Color FillColor { get; set; }
         public Color IconColor { get; set; }
 
+        /// <summary>Draws its fill and its icon: a cross, a bar or a square.</summary>
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            e.Graphics.Clear(FillColor.IsEmpty ? BackColor : FillColor);
+            using var pen = new Pen(IconColor.IsEmpty ? ForeColor : IconColor, 1.5f);
+            var x = Width / 2;
+            var y = Height / 2;
+            if (ControlBoxType == ControlBoxType.CloseBox)
+            {
+                e.Graphics.DrawLine(pen, x - 5, y - 5, x + 5, y + 5);
+                e.Graphics.DrawLine(pen, x - 5, y + 5, x + 5, y - 5);
+            }
+            else if (ControlBoxType == ControlBoxType.MinimizeBox)
+                e.Graphics.DrawLine(pen, x - 5, y + 4, x + 5, y + 4);
+            else
+                e.Graphics.DrawRectangle(pen, x - 5, y - 5, 10, 10);
+        }
+
         protected override void OnClick(System.EventArgs e)
         {
             base.OnClick(e);
@@ -55,6 +73,14 @@ namespace Guna.UI2.WinForms
     public class Guna2Panel : Panel
     {
         public Color FillColor { get; set; }
+
+        protected override void OnPaintBackground(PaintEventArgs e)
+        {
+            if (FillColor.IsEmpty)
+                base.OnPaintBackground(e);
+            else
+                e.Graphics.Clear(FillColor);
+        }
     }
 
     public class Guna2GroupBox : GroupBox
