@@ -8,7 +8,21 @@ Imports PelveZa
 ''' once per test run with its database in a folder of that run.
 ''' </summary>
 Public Module TheProgram
-    Public ReadOnly DataFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "PelveZaTests-" & Guid.NewGuid().ToString("N"))).FullName
+    Public ReadOnly DataFolder As String = CreateDataFolder()
+
+    ''' <summary>A folder of this test run, deleted when the run ends.</summary>
+    Private Function CreateDataFolder() As String
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "PelveZaTests-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim delete As EventHandler = Sub()
+                                         Try
+                                             Directory.Delete(folder, True)
+                                         Catch ex As IOException
+                                         End Try
+                                     End Sub
+        AddHandler AppDomain.CurrentDomain.DomainUnload, delete
+        AddHandler AppDomain.CurrentDomain.ProcessExit, delete
+        Return folder
+    End Function
 
     Public ReadOnly Property DatabasePath As String = Path.Combine(DataFolder, "PelveZa.dll")
 

@@ -1,8 +1,5 @@
 namespace Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2 {
     using System;
-    using System.Collections.ObjectModel;
-    using System.ComponentModel;
-    using System.IO;
     using System.Xml;
     using System.Xml.Serialization;
     using Ksef.Invoices.Parsers;
