@@ -96,11 +96,11 @@ public sealed class KsefStubServer : IDisposable
         var path = request.Url.AbsolutePath;
         var call = path.Contains("/online/") ? path.Substring(path.IndexOf("/online/", StringComparison.Ordinal)) : path;
         Console.WriteLine($"{DateTime.Now:HH:mm:ss} {request.HttpMethod} {call}");
-        string body;
-        using (var reader = new StreamReader(request.InputStream, Encoding.UTF8))
-            body = reader.ReadToEnd();
         try
         {
+            string body;
+            using (var reader = new StreamReader(request.InputStream, Encoding.UTF8))
+                body = reader.ReadToEnd();
             if (call == "/online/Session/AuthorisationChallenge" && request.HttpMethod == "POST")
                 Challenge(context.Response, body);
             else if (call == "/online/Session/InitToken" && request.HttpMethod == "POST")
@@ -115,6 +115,10 @@ public sealed class KsefStubServer : IDisposable
         catch (Exception ex) when (ex is JsonException || ex is System.Xml.XmlException || ex is FormatException || ex is InvalidOperationException || ex is KeyNotFoundException)
         {
             Error(context.Response, 400, "online", 21405, "Błąd walidacji danych wejściowych: " + ex.Message);
+        }
+        catch (Exception ex) when (ex is HttpListenerException || ex is IOException)
+        {
+            Console.WriteLine("The client went away: " + ex.Message);
         }
     }
 
