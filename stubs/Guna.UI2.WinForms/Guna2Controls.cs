@@ -1,6 +1,7 @@
 // Stand-in for Guna.UI2.WinForms (a commercial control library that is not served): the controls
 // the program's designer files create, as subclasses of the matching WinForms controls, with only
-// the members those files set or call. Colours, radii and states are kept, not drawn.
+// the members those files set or call. Radii and states are kept, not drawn; panels, control boxes
+// and buttons draw their fill colour.
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -109,7 +110,10 @@ namespace Guna.UI2.WinForms
     {
         public int BorderRadius { get; set; }
         public ButtonMode ButtonMode { get; set; }
-        public Color FillColor { get; set; }
+
+        /// <summary>The colour behind the text: the button's face.</summary>
+        public Color FillColor { get => BackColor; set => BackColor = value; }
+
         public Size ImageSize { get; set; }
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)] public StateStyle CheckedState { get; } = new StateStyle();
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)] public StateStyle HoverState { get; } = new StateStyle();

@@ -1,6 +1,6 @@
 // Stand-in for Microsoft.Web.WebView2.WinForms.WebView2, a browser engine control (the served
 // package needs Windows' WebView2 runtime). It renders nothing: NavigateToString keeps the HTML it
-// was given as the control's Text and shows it as source in a read-only text box.
+// was given as the control's Text and shows it as source in a read-only text box that fills it.
 using System.ComponentModel;
 using System.Drawing;
 using System.Threading.Tasks;
@@ -29,6 +29,16 @@ namespace Microsoft.Web.WebView2.WinForms
         {
             Text = htmlContent;
             _view.Text = htmlContent;
+        }
+
+        /// <summary>
+        /// The box sets its own height when its handle is made, after the control was docked or
+        /// sized; a layout pass then makes it fill the control again.
+        /// </summary>
+        protected override void OnCreateControl()
+        {
+            base.OnCreateControl();
+            PerformLayout();
         }
 
         public void BeginInit()
