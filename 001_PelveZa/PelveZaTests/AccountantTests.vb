@@ -6,7 +6,6 @@ Imports PelveZa
 ''' <summary>"Przekaż do księgowości": the JPK_V7M (2) of the ticked invoices, then the JSON export of the period.</summary>
 Public Class AccountantTests
     Private Shared ReadOnly Jpk As XNamespace = "http://crd.gov.pl/wzor/2021/12/27/11148/"
-    Private Shared ReadOnly Etd As XNamespace = "http://crd.gov.pl/xml/schematy/dziedzinowe/mf/2021/06/08/eD/DefinicjeTypy/"
 
     ''' <summary>Lists November with the firm's NIP configured and ticks the rows of these numbers.</summary>
     Private Shared Function Prepare(ParamArray ticked As String()) As KSEF_wizualizacja
@@ -50,7 +49,9 @@ Public Class AccountantTests
         Dim value = Function(parent As XElement, name As String) parent.Element(Jpk + name).Value
         Dim naglowek = root.Element(Jpk + "Naglowek")
         Assert.Equal({"2026", "11"}, {value(naglowek, "Rok"), value(naglowek, "Miesiac")})
-        Assert.Equal("6260181591", root.Element(Jpk + "Podmiot1").Element(Jpk + "OsobaNiefizyczna").Element(Etd + "NIP").Value)
+        Dim podmiot = root.Element(Jpk + "Podmiot1").Element(Jpk + "OsobaNiefizyczna")
+        Assert.Equal({"6260181591", "Przykładowa Firma Sp. z o.o.", "biuro@przykladowa-firma.example"},
+                     {"NIP", "PelnaNazwa", "Email"}.Select(Function(n) value(podmiot, n)))
         Dim ewidencja = root.Element(Jpk + "Ewidencja")
         Dim sale = ewidencja.Elements(Jpk + "SprzedazWiersz").Single()
         Assert.Equal({"1", "1830166138", "FV/2026/11/001", "200.00", "16.00", "1500.00", "345.00"},

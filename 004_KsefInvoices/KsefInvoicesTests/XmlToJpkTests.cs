@@ -57,6 +57,35 @@ public class XmlToJpkTests
     }
 
     [Fact]
+    public void A_net_amount_and_its_VAT_are_written_together_when_either_is()
+    {
+        var jpk = Convert(
+            Sale("S/5", "<P_13_3>9.00</P_13_3><P_14_3>0.45</P_14_3><P_13_2>10.00</P_13_2>"),
+            Purchase("Z/1", "<P_13_1>1.63</P_13_1><P_14_1>0.37</P_14_1>")).Value;
+        var row = jpk.Ewidencja.SprzedazWiersz.Single();
+        var p = jpk.Deklaracja.PozycjeSzczegolowe;
+
+        Assert.True(row.K_17Specified && row.K_18Specified);
+        Assert.Equal((9L, 0L, 2L, 0L), (p.P_15, p.P_16, p.P_42, p.P_43));
+        Assert.True(p.P_15Specified && p.P_16Specified && p.P_42Specified && p.P_43Specified);
+        Assert.False(p.P_19Specified || p.P_20Specified || p.P_40Specified || p.P_41Specified);
+        var xml = jpk.SerializeToXml(false).Value;
+        Assert.Contains("<P_15>9</P_15><P_16>0</P_16>", xml);
+        Assert.Contains("<P_42>2</P_42><P_43>0</P_43>", xml);
+    }
+
+    [Fact]
+    public void A_sale_to_an_EU_buyer_carries_its_VAT_UE_number_and_country()
+    {
+        var invoice = Invoices.Fa2("S/UE", Invoices.Firm, Invoices.Kwadrat, "<P_13_6_2>500.00</P_13_6_2>")
+            .Replace($"<NIP>{Invoices.Kwadrat}</NIP>", "<KodUE>DE</KodUE><NrVatUE>811907980</NrVatUE>");
+
+        var row = Convert(new KsefInvoiceData(KsefInvoiceTypes.Sell, invoice)).Value.Ewidencja.SprzedazWiersz.Single();
+
+        Assert.Equal(("DE", "811907980", 500.00m), (row.KodKrajuNadaniaTIN, row.NrKontrahenta, row.K_21));
+    }
+
+    [Fact]
     public void Invoices_where_the_NIP_is_not_seller_or_buyer_are_logged_and_unparsable_ones_left_out()
     {
         var result = Convert(

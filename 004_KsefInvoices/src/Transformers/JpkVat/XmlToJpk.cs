@@ -41,6 +41,12 @@ public static class XmlToJpk
     };
 
     /// <summary>
+    /// The net amounts whose VAT follows them (K_15/K_16 … K_42/K_43, and the declaration's P_ of
+    /// the same numbers): the schema takes both of a pair or neither.
+    /// </summary>
+    private static readonly int[] PairedNetFields = { 15, 17, 19, 23, 25, 27, 29, 31, 40, 42 };
+
+    /// <summary>
     /// Builds the JPK_V7M (2) of the request's month: invoices that do not parse are logged and left
     /// out, the rest pass the seller/buyer check below; a sale becomes a SprzedazWiersz, a purchase a
     /// ZakupWiersz, and the declaration sums the register in whole złoty.
@@ -67,7 +73,8 @@ public static class XmlToJpk
             {
                 var row = new JPKEwidencjaSprzedazWiersz
                 {
-                    NrKontrahenta = buyer?.NIP ?? buyer?.NrID ?? "brak",
+                    KodKrajuNadaniaTIN = buyer?.KodUESpecified == true ? buyer.KodUE.ToString() : null,
+                    NrKontrahenta = buyer?.NIP ?? buyer?.NrVatUE ?? buyer?.NrID ?? "brak",
                     NazwaKontrahenta = buyer?.Nazwa ?? "brak",
                     DowodSprzedazy = fa.P_2,
                     DataWystawienia = fa.P_1,
@@ -110,7 +117,7 @@ public static class XmlToJpk
 
     /// <summary>
     /// P_n is the register's K_n total rounded to whole złoty (half away from zero), written only
-    /// when not zero; the totals P_37, P_38, P_48 and the balance P_51/P_53/P_62 follow their
+    /// when not zero or when the other of its pair is written; the totals P_37, P_38, P_48 and the balance P_51/P_53/P_62 follow their
     /// descriptions in JPKDeklaracjaPozycjeSzczegolowe.
     /// </summary>
     private static void FillDeclaration(JPKDeklaracjaPozycjeSzczegolowe p,
@@ -120,6 +127,7 @@ public static class XmlToJpk
             SetPosition(p, n, sales.Sum(r => Amount(r, "K_" + n)));
         for (var n = 40; n <= 47; n++)
             SetPosition(p, n, purchases.Sum(r => Amount(r, "K_" + n)));
+        WritePairs(p, "P_");
 
         long Sum(params int[] positions) => positions.Sum(n => Position(p, n));
         SetPosition(p, 37, Sum(10, 11, 13, 15, 17, 19, 21, 22, 23, 25, 27, 29, 31));
@@ -140,7 +148,24 @@ public static class XmlToJpk
             typeof(T).GetProperty(field)!.SetValue(row, value);
             typeof(T).GetProperty(field + "Specified")!.SetValue(row, true);
         }
-        return row;
+        return WritePairs(row, "K_");
+    }
+
+    /// <summary>
+    /// Where one of a pair of PairedNetFields is written, its partner is written too (as 0).
+    /// </summary>
+    private static T WritePairs<T>(T target, string prefix)
+    {
+        foreach (var n in PairedNetFields)
+        {
+            var net = typeof(T).GetProperty(prefix + n + "Specified");
+            var vat = typeof(T).GetProperty(prefix + (n + 1) + "Specified");
+            if (net is null || vat is null) continue;
+            var written = (bool)net.GetValue(target)! || (bool)vat.GetValue(target)!;
+            net.SetValue(target, written);
+            vat.SetValue(target, written);
+        }
+        return target;
     }
 
     private static decimal Amount(object row, string field) =>

@@ -124,10 +124,10 @@ namespace Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2 {
     [System.Xml.Serialization.XmlTypeAttribute("JPKPodmiot1OsobaNiefizyczna", Namespace=JPK.Namespace, AnonymousType=true)]
     public class JPKPodmiot1OsobaNiefizyczna {
 
-        [System.Xml.Serialization.XmlElementAttribute("NIP", Namespace=JPK.EtdNamespace)]
+        [System.Xml.Serialization.XmlElementAttribute("NIP")]
         public string NIP { get; set; }
 
-        [System.Xml.Serialization.XmlElementAttribute("PelnaNazwa", Namespace=JPK.EtdNamespace)]
+        [System.Xml.Serialization.XmlElementAttribute("PelnaNazwa")]
         public string PelnaNazwa { get; set; }
 
         [System.Xml.Serialization.XmlElementAttribute("Email")]
