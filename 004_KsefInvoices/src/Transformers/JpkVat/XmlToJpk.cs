@@ -117,8 +117,8 @@ public static class XmlToJpk
 
     /// <summary>
     /// P_n is the register's K_n total rounded to whole złoty (half away from zero), written only
-    /// when not zero or when the other of its pair is written; the totals P_37, P_38, P_48 and the balance P_51/P_53/P_62 follow their
-    /// descriptions in JPKDeklaracjaPozycjeSzczegolowe.
+    /// when not zero or when the other of its pair is written; the totals P_37, P_38, P_48 and the
+    /// balance P_51/P_53/P_62 follow their descriptions in JPKDeklaracjaPozycjeSzczegolowe.
     /// </summary>
     private static void FillDeclaration(JPKDeklaracjaPozycjeSzczegolowe p,
         IEnumerable<JPKEwidencjaSprzedazWiersz> sales, IEnumerable<JPKEwidencjaZakupWiersz> purchases)
