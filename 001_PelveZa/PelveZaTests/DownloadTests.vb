@@ -55,11 +55,11 @@ Public Class DownloadTests
         Dim log = Download(KsefServerFixture.Token)
 
         Assert.Contains("Rozpoczynam pobieranie faktur za okres od 2026-11-01 00:00:00", log)
-        Assert.Contains("Znaleziono: 3 faktur", log)
+        Assert.Contains("Znaleziono: 4 faktur", log)
         Assert.Contains("Zapisywanie faktur na dysku", log)
         Assert.Contains("Zapisywanie faktur w bazie", log)
         Dim invoices = Query("select * from Invoices order by inv_nr")
-        Assert.Equal({"123/11/2026", "FV/2026/11/001", "FV/2026/11/002"}, invoices.Rows.Cast(Of DataRow)().Select(Function(r) r("inv_nr").ToString()))
+        Assert.Equal({"123/11/2026", "FV/2026/11/001", "FV/2026/11/002", "S/31/11/2026"}, invoices.Rows.Cast(Of DataRow)().Select(Function(r) r("inv_nr").ToString()))
         Dim sale = invoices.Rows(1)
         Assert.Matches("^6260181591-20261105-[0-9A-F]{12}-[0-9A-F]{2}$", sale("inv_KSeF_id").ToString())
         Assert.Equal(1L, sale("inv_type"))
@@ -76,15 +76,18 @@ Public Class DownloadTests
         Assert.Equal(2L, purchase("inv_type"))
         Assert.Equal(1L, purchase("inv_paid"))
         Assert.Equal("zapłacono", purchase("inv_payment_info"))
+        ' Served after the invoices above: FV/2026/11/002 with FormaPlatnosci only, S/31/11/2026 with no Platnosc.
+        Assert.Equal({"", "brak numeru", "", "0", "", "brak numeru", "", "0"},
+                     {2, 3}.SelectMany(Function(i) {"inv_due_date", "inv_account_nr", "inv_payment_info", "inv_paid"}.Select(Function(n) invoices.Rows(i)(n).ToString())))
         Assert.Contains("<P_2>FV/2026/11/001</P_2>", sale("inv_XML").ToString())
         Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Invoices", sale("inv_KSeF_id").ToString() & ".xml")))
         Dim rows = Query("select inv_row_nazwa, inv_row_stawkaPodatku from Invoice_rows where inv_KSeF_id = @p0 order by inv_row_lp", sale("inv_KSeF_id"))
         Assert.Equal({"23", "23", "8"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r(1).ToString()))
-        Assert.Equal(7, Query("select * from Invoice_rows").Rows.Count)
+        Assert.Equal(8, Query("select * from Invoice_rows").Rows.Count)
 
         Download(KsefServerFixture.Token)
-        Assert.Equal(3, Query("select * from Invoices").Rows.Count)
-        Assert.Equal(7, Query("select * from Invoice_rows").Rows.Count)
+        Assert.Equal(4, Query("select * from Invoices").Rows.Count)
+        Assert.Equal(8, Query("select * from Invoice_rows").Rows.Count)
     End Sub
 
     <Fact>
@@ -103,7 +106,7 @@ Public Class DownloadTests
 
         Assert.Contains("Używam zapisanej sesji KSeF", log)
         Assert.DoesNotContain("Otwieranie sesji KSeF", log)
-        Assert.Contains("Znaleziono: 3 faktur", log)
+        Assert.Contains("Znaleziono: 4 faktur", log)
     End Sub
 
     <Fact>

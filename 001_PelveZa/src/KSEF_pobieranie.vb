@@ -114,7 +114,7 @@ Public Class KSEF_pobieranie
             Else
                 invDateSale = ""
             End If
-            Dim terminZaplaty As String
+            Dim terminZaplaty As String = ""
             If parseResult.Value.Fa.Platnosc?.TerminPlatnosci IsNot Nothing Then
                 For Each myTermin As FakturaFaPlatnoscTerminPlatnosci In parseResult.Value.Fa.Platnosc.TerminPlatnosci
                     terminZaplaty = Year(myTermin.Termin) & "-" & Format(Month(myTermin.Termin), "00") & "-" & Format(DateAndTime.Day(myTermin.Termin), "00")
@@ -123,7 +123,7 @@ Public Class KSEF_pobieranie
             Else
                 terminZaplaty = ""
             End If
-            Dim wplacono As String
+            Dim wplacono As String = "brak numeru"
             If parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso parseResult.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
                 wplacono = "wiele numerów"
             ElseIf parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing Then
@@ -133,8 +133,8 @@ Public Class KSEF_pobieranie
             Else
                 wplacono = "brak numeru"
             End If
-            Dim dataZaplaty As String
-            Dim czyWplacono As Integer
+            Dim dataZaplaty As String = ""
+            Dim czyWplacono As Integer = 0
             If parseResult.Value.Fa.Platnosc?.DataZaplaty IsNot Nothing Then
                 dataZaplaty = Year(parseResult.Value.Fa.Platnosc.DataZaplaty) & "-" & Format(Month(parseResult.Value.Fa.Platnosc.DataZaplaty), "00") & "-" & Format(DateAndTime.Day(parseResult.Value.Fa.Platnosc.DataZaplaty), "00")
                 If parseResult.Value.Fa.Platnosc.DataZaplaty.ToString("yyyy-MM-dd HH:mm:ss") <> "0001-01-01 00:00:00" Then

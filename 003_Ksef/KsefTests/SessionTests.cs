@@ -61,7 +61,7 @@ public class SessionTests
             .Result;
 
         Assert.True(result.IsSuccess, result.IsFailure ? result.Error : "");
-        Assert.Equal(new[] { "123/11/2026", "FV/2026/11/001", "FV/2026/11/002" }, result.Value.Select(i => i.Header.InvoiceReferenceNumber).OrderBy(n => n, StringComparer.Ordinal));
+        Assert.Equal(new[] { "123/11/2026", "FV/2026/11/001", "FV/2026/11/002", "S/31/11/2026" }, result.Value.Select(i => i.Header.InvoiceReferenceNumber).OrderBy(n => n, StringComparer.Ordinal));
         Assert.NotEqual("SESJA-SPOZA-SERWERA", store.GetStoredSession(options.ToSessionStoreKey()).Value.Token);
     }
 }
