@@ -34,4 +34,13 @@ public class XmlToHtmlTransformerTests
         Assert.Contains("6260181591-20261105-ABCDEF012345-0C", text);
         Assert.Contains("&lt;b&gt;pilne&lt;/b&gt;", text);
     }
+
+    [Fact]
+    public void An_EU_buyer_is_shown_with_its_VAT_UE_number()
+    {
+        var invoice = Invoices.Fa2("S/UE", Invoices.Firm, Invoices.Kwadrat, "")
+            .Replace($"<NIP>{Invoices.Kwadrat}</NIP>", "<KodUE>DE</KodUE><NrVatUE>811907980</NrVatUE>");
+
+        Assert.Contains("NIP: DE811907980<br>", XmlToHtmlTransformer.Transform(invoice, "", ""));
+    }
 }

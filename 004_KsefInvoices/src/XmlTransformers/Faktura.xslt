@@ -75,7 +75,7 @@
   </xsl:template>
 
   <xsl:template match="fa:Podmiot1 | fa:Podmiot2">
-    NIP: <xsl:value-of select="fa:DaneIdentyfikacyjne/fa:NIP"/><br/>
+    NIP: <xsl:value-of select="concat(fa:DaneIdentyfikacyjne/fa:NIP, fa:DaneIdentyfikacyjne/fa:KodUE, fa:DaneIdentyfikacyjne/fa:NrVatUE, fa:DaneIdentyfikacyjne/fa:NrID)"/><br/>
     <xsl:value-of select="fa:DaneIdentyfikacyjne/fa:Nazwa"/><br/>
     <xsl:value-of select="fa:Adres/fa:AdresL1"/><br/>
     <xsl:if test="fa:Adres/fa:AdresL2"><xsl:value-of select="fa:Adres/fa:AdresL2"/><br/></xsl:if>
