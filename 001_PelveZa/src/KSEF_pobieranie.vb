@@ -120,8 +120,6 @@ Public Class KSEF_pobieranie
                     terminZaplaty = Year(myTermin.Termin) & "-" & Format(Month(myTermin.Termin), "00") & "-" & Format(DateAndTime.Day(myTermin.Termin), "00")
                     Exit For
                 Next
-            Else
-                terminZaplaty = ""
             End If
             Dim wplacono As String = "brak numeru"
             If parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso parseResult.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
@@ -130,8 +128,6 @@ Public Class KSEF_pobieranie
                 For Each myRachunekBankowy As TRachunekBankowy In parseResult.Value.Fa.Platnosc.RachunekBankowy
                     wplacono = myRachunekBankowy.NrRB
                 Next
-            Else
-                wplacono = "brak numeru"
             End If
             Dim dataZaplaty As String = ""
             Dim czyWplacono As Integer = 0
