@@ -83,8 +83,13 @@ Public Class BrowseTests
                 view.txtOpis.Text = "Zapłacić do piątku"
                 view.Guna2Button1.PerformClick()
                 Assert.Contains("Zapłacić do piątku", view.wvInvoice.Text)
+                ' The arrow keys move the current row without a click: the note goes to that row.
+                view.dgvListaFaktur.CurrentCell = view.dgvListaFaktur.Rows(2).Cells(3)
+                view.txtOpis.Text = "Korekta"
+                view.Guna2Button1.PerformClick()
             End Sub)
         Assert.Equal("Zapłacić do piątku", Query("select inv_description from Invoices where inv_KSeF_id = @p0", Purchase).Rows(0)(0))
+        Assert.Equal("Korekta", Query("select inv_description from Invoices where inv_KSeF_id = @p0", Sale2).Rows(0)(0))
     End Sub
 
     <Fact>
@@ -109,6 +114,31 @@ Public Class BrowseTests
         Run(Sub() view.btnPaid.PerformClick())
         Assert.Equal(0L, Query("select inv_paid from Invoices where inv_KSeF_id = @p0", Sale1).Rows(0)(0))
         Run(Sub() Assert.Equal("Oznacz: zapłacona", view.btnPaid.Text))
+
+        ' After the arrow keys, the flag of the current row (the paid purchase) is flipped.
+        Run(Sub()
+                view.dgvListaFaktur.CurrentCell = view.dgvListaFaktur.Rows(1).Cells(3)
+                view.btnPaid.PerformClick()
+            End Sub)
+        Assert.Equal({0L, 0L}, {Sale1, Purchase}.Select(Function(k) CLng(Query("select inv_paid from Invoices where inv_KSeF_id = @p0", k).Rows(0)(0))))
+    End Sub
+
+    <Fact>
+    Public Sub On_an_empty_list_a_header_click_and_the_note_and_paid_buttons_do_nothing()
+        Dim form = MainForm()
+        SeedInvoices(form)
+        Dim view = BrowseNovember(form)
+
+        Run(Sub()
+                view.txtKontrahentName.Text = "Nikt taki"
+                view.btnFiltruj.PerformClick()
+                ' As the grid raises CellClick for a header click (Mono's grid raises none).
+                CallPrivate(view, "dgvListaFaktur_CellClick", view.dgvListaFaktur, New DataGridViewCellEventArgs(3, -1))
+                view.Guna2Button1.PerformClick()
+                view.btnPaid.PerformClick()
+                view.txtKontrahentName.Text = ""
+            End Sub)
+        Assert.Empty(ListedNumbers(view))
     End Sub
 
     <Fact>

@@ -81,13 +81,33 @@ Public Class DownloadTests
                      {2, 3}.SelectMany(Function(i) {"inv_due_date", "inv_account_nr", "inv_payment_info", "inv_paid"}.Select(Function(n) invoices.Rows(i)(n).ToString())))
         Assert.Contains("<P_2>FV/2026/11/001</P_2>", sale("inv_XML").ToString())
         Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Invoices", sale("inv_KSeF_id").ToString() & ".xml")))
-        Dim rows = Query("select inv_row_nazwa, inv_row_stawkaPodatku from Invoice_rows where inv_KSeF_id = @p0 order by inv_row_lp", sale("inv_KSeF_id"))
+        Dim rows = Query("select inv_row_nazwa, inv_row_stawkaPodatku, inv_row_DataDostawy from Invoice_rows where inv_KSeF_id = @p0 order by inv_row_lp", sale("inv_KSeF_id"))
         Assert.Equal({"23", "23", "8"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r(1).ToString()))
+        ' Only the first row has its own delivery date.
+        Assert.Equal({"2026-11-03", "", ""}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r(2).ToString()))
+        Assert.Equal(1, Query("select * from Invoice_rows where inv_row_nazwa = @p0", "Kalendarz książkowy 2027 'Biurowy'").Rows.Count)
         Assert.Equal(8, Query("select * from Invoice_rows").Rows.Count)
 
-        Download(KsefServerFixture.Token)
+        ' The invoices stored before are skipped without an error.
+        Assert.DoesNotContain("Wystąpił błąd", Download(KsefServerFixture.Token))
         Assert.Equal(4, Query("select * from Invoices").Rows.Count)
         Assert.Equal(8, Query("select * from Invoice_rows").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub An_invoice_the_database_does_not_take_is_logged()
+        Dim form = MainForm()
+        Run(Sub()
+                form.KseF_pobieranie1.DBConnection = form.ConnStringSQLite & ";Read Only=True"
+                form.KseF_pobieranie1.uxLogField.Clear()
+            End Sub)
+        Try
+            SeedInvoices(form)
+        Finally
+            Run(Sub() form.KseF_pobieranie1.DBConnection = form.ConnStringSQLite)
+        End Try
+
+        Assert.Contains("Wystąpił błąd podczas zapisywania faktury FV/2026/11/001 (" & Sale1 & "): ", Run(Function() form.KseF_pobieranie1.uxLogField.Text))
     End Sub
 
     <Fact>

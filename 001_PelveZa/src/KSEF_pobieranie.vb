@@ -179,41 +179,41 @@ Public Class KSEF_pobieranie
                 Dim myNrWiersza As String
                 Dim myTowarNazwa As String
                 Dim myJM As String
-                Dim myIlosc As Double
-                Dim myCenaNetto As Double
-                Dim myCenaBrutto As Double
-                Dim myKwotaOpustow As Double
-                Dim mySumaNetto As Double
-                Dim mySumaBrutto As Double
-                Dim mySumaVat As Double
+                Dim myIlosc As Double = 0
+                Dim myCenaNetto As Double = 0
+                Dim myCenaBrutto As Double = 0
+                Dim myKwotaOpustow As Double = 0
+                Dim mySumaNetto As Double = 0
+                Dim mySumaBrutto As Double = 0
+                Dim mySumaVat As Double = 0
                 Dim myStawkaVat As String
                 Dim myVat15 As String
-                Dim myKursWaluty As String, myDataDostawy As String, myGTIN As String, myPKWiU As String,
-                    myCN As String, myPKOB As String, myKwotaAkcyzy As Double, myGTU As String, myProcedura As String
+                Dim myKursWaluty As String = "", myDataDostawy As String = "", myGTIN As String, myPKWiU As String,
+                    myCN As String, myPKOB As String, myKwotaAkcyzy As Double = 0, myGTU As String = "", myProcedura As String = ""
 
                 If parseResult.Value.Fa.FaWiersz.Count > 0 Then
                     For Each invRows As FakturaFaFaWiersz In parseResult.Value.Fa.FaWiersz
                         myNrWiersza = invRows.NrWierszaFa
                         myTowarNazwa = invRows.P_7
                         myJM = invRows.P_8A
-                        If invRows.P_8BSpecified Then myIlosc = Convert.ToDouble(invRows.P_8B)
-                        If invRows.P_9ASpecified Then myCenaNetto = Convert.ToDouble(invRows.P_9A)
-                        If invRows.P_9BSpecified Then myCenaBrutto = Convert.ToDouble(invRows.P_9B)
-                        If invRows.P_10Specified Then myKwotaOpustow = Convert.ToDouble(invRows.P_10)
-                        If invRows.P_11Specified Then mySumaNetto = Convert.ToDouble(invRows.P_11)
-                        If invRows.P_11ASpecified Then mySumaBrutto = Convert.ToDouble(invRows.P_11A)
-                        If invRows.P_11VatSpecified Then mySumaVat = Convert.ToDouble(invRows.P_11Vat)
+                        myIlosc = If(invRows.P_8BSpecified, Convert.ToDouble(invRows.P_8B), 0)
+                        myCenaNetto = If(invRows.P_9ASpecified, Convert.ToDouble(invRows.P_9A), 0)
+                        myCenaBrutto = If(invRows.P_9BSpecified, Convert.ToDouble(invRows.P_9B), 0)
+                        myKwotaOpustow = If(invRows.P_10Specified, Convert.ToDouble(invRows.P_10), 0)
+                        mySumaNetto = If(invRows.P_11Specified, Convert.ToDouble(invRows.P_11), 0)
+                        mySumaBrutto = If(invRows.P_11ASpecified, Convert.ToDouble(invRows.P_11A), 0)
+                        mySumaVat = If(invRows.P_11VatSpecified, Convert.ToDouble(invRows.P_11Vat), 0)
                         myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12, invRows.P_12Specified, Function(p) CStr(CInt(p)))
                         myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12_Zal_15, invRows.P_12_Zal_15Specified, Function(p) "Tak")
-                        If invRows.KursWalutySpecified Then myKursWaluty = invRows.KursWaluty
-                        If invRows.P_6ASpecified Then myDataDostawy = invRows.P_6A.ToString("yyyy-MM-dd")
+                        myKursWaluty = If(invRows.KursWalutySpecified, invRows.KursWaluty, "")
+                        myDataDostawy = If(invRows.P_6ASpecified, invRows.P_6A.ToString("yyyy-MM-dd"), "")
                         myGTIN = invRows.GTIN
                         myPKWiU = invRows.PKWiU
                         myCN = invRows.CN
                         myPKOB = invRows.PKOB
-                        If invRows.KwotaAkcyzySpecified Then myKwotaAkcyzy = Convert.ToDouble(invRows.KwotaAkcyzy)
-                        If invRows.GTUSpecified Then myGTU = invRows.GTU
-                        If invRows.ProceduraSpecified Then myProcedura = invRows.Procedura
+                        myKwotaAkcyzy = If(invRows.KwotaAkcyzySpecified, Convert.ToDouble(invRows.KwotaAkcyzy), 0)
+                        myGTU = If(invRows.GTUSpecified, invRows.GTU, "")
+                        myProcedura = If(invRows.ProceduraSpecified, invRows.Procedura, "")
 
                         Dim invRowSql As String = "Insert into invoice_rows 
                 (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
@@ -222,15 +222,24 @@ Public Class KSEF_pobieranie
                 inv_row_StawkaPodatku, inv_row_zal15, inv_row_KursWaluty, inv_row_DataDostawy, inv_row_gtin, 
                 inv_row_pkwiu, inv_row_cn, inv_row_pkob, inv_row_KwotaAkcyzy, inv_row_GTU, 
                 inv_row_procedura, inv_row_NKUP) values
-                ('" & invoiceData.Header.KsefReferenceNumber & "','" & myNrWiersza & "','" & myTowarNazwa & "','" & myJM & "',
-                '" & myIlosc & "','" & myCenaNetto & "','" & myCenaBrutto & "',
-                '" & myKwotaOpustow & "','" & mySumaNetto & "','" & mySumaBrutto & "','" & mySumaVat & "',
-                '" & myStawkaVat & "','" & myVat15 & "','" & myKursWaluty & "','" & myDataDostawy & "','" & myGTIN & "',
-                '" & myPKWiU & "','" & myCN & "','" & myPKOB & "','" & myKwotaAkcyzy & "','" & myGTU & "',
-                '" & myProcedura & "','0')"
+                (@p0, @p1, @p2, @p3,
+                @p4, @p5, @p6,
+                @p7, @p8, @p9, @p10,
+                @p11, @p12, @p13, @p14, @p15,
+                @p16, @p17, @p18, @p19, @p20,
+                @p21, '0')"
+                        Dim invRowValues As Object() = {invoiceData.Header.KsefReferenceNumber, myNrWiersza, myTowarNazwa, myJM,
+                            myIlosc, myCenaNetto, myCenaBrutto,
+                            myKwotaOpustow, mySumaNetto, mySumaBrutto, mySumaVat,
+                            myStawkaVat, myVat15, myKursWaluty, myDataDostawy, myGTIN,
+                            myPKWiU, myCN, myPKOB, myKwotaAkcyzy, myGTU,
+                            myProcedura}
 
                         Using sqlConn2 As New SQLiteConnection(DBConnection)
                             Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
+                            For i = 0 To invRowValues.Length - 1
+                                sqlCommand2.Parameters.AddWithValue("@p" & i, If(invRowValues(i), ""))
+                            Next
                             sqlConn2.Open()
                             sqlCommand2.ExecuteNonQuery()
                             sqlConn2.Close()
@@ -242,19 +251,19 @@ Public Class KSEF_pobieranie
                             myNrWiersza = invRows.NrWierszaZam
                             myTowarNazwa = invRows.P_7Z
                             myJM = invRows.P_8AZ
-                            If invRows.P_8BZSpecified Then myIlosc = Convert.ToDouble(invRows.P_8BZ)
-                            If invRows.P_9AZSpecified Then myCenaNetto = Convert.ToDouble(invRows.P_9AZ)
-                            If invRows.P_11NettoZSpecified Then mySumaNetto = Convert.ToDouble(invRows.P_11NettoZ)
-                            If invRows.P_11VatZSpecified Then mySumaVat = Convert.ToDouble(invRows.P_11VatZ)
+                            myIlosc = If(invRows.P_8BZSpecified, Convert.ToDouble(invRows.P_8BZ), 0)
+                            myCenaNetto = If(invRows.P_9AZSpecified, Convert.ToDouble(invRows.P_9AZ), 0)
+                            mySumaNetto = If(invRows.P_11NettoZSpecified, Convert.ToDouble(invRows.P_11NettoZ), 0)
+                            mySumaVat = If(invRows.P_11VatZSpecified, Convert.ToDouble(invRows.P_11VatZ), 0)
                             myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12Z, invRows.P_12ZSpecified, Function(p) CStr(CInt(p)))
                             myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12Z_Zal_15, invRows.P_12Z_Zal_15Specified, Function(p) "Tak")
                             myGTIN = invRows.GTINZ
                             myPKWiU = invRows.PKWiUZ
                             myCN = invRows.CNZ
                             myPKOB = invRows.PKOBZ
-                            If invRows.KwotaAkcyzyZSpecified Then myKwotaAkcyzy = Convert.ToDouble(invRows.KwotaAkcyzyZ)
-                            If invRows.GTUZSpecified Then myGTU = invRows.GTUZ
-                            If invRows.ProceduraZSpecified Then myProcedura = invRows.ProceduraZ
+                            myKwotaAkcyzy = If(invRows.KwotaAkcyzyZSpecified, Convert.ToDouble(invRows.KwotaAkcyzyZ), 0)
+                            myGTU = If(invRows.GTUZSpecified, invRows.GTUZ, "")
+                            myProcedura = If(invRows.ProceduraZSpecified, invRows.ProceduraZ, "")
 
                             Dim invRowSql As String = "Insert into invoice_rows 
                 (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
@@ -263,15 +272,24 @@ Public Class KSEF_pobieranie
                 inv_row_StawkaPodatku, inv_row_zal15, inv_row_KursWaluty, inv_row_DataDostawy, inv_row_gtin, 
                 inv_row_pkwiu, inv_row_cn, inv_row_pkob, inv_row_KwotaAkcyzy, inv_row_GTU, 
                 inv_row_procedura, inv_row_NKUP) values
-                ('" & invoiceData.Header.KsefReferenceNumber & "','" & myNrWiersza & "','" & myTowarNazwa & "','" & myJM & "',
-                '" & myIlosc & "','" & myCenaNetto & "','" & myCenaBrutto & "',
-                '" & myKwotaOpustow & "','" & mySumaNetto & "','" & mySumaBrutto & "','" & mySumaVat & "',
-                '" & myStawkaVat & "','" & myVat15 & "','" & myKursWaluty & "','" & myDataDostawy & "','" & myGTIN & "',
-                '" & myPKWiU & "','" & myCN & "','" & myPKOB & "','" & myKwotaAkcyzy & "','" & myGTU & "',
-                '" & myProcedura & "','0')"
+                (@p0, @p1, @p2, @p3,
+                @p4, @p5, @p6,
+                @p7, @p8, @p9, @p10,
+                @p11, @p12, @p13, @p14, @p15,
+                @p16, @p17, @p18, @p19, @p20,
+                @p21, '0')"
+                            Dim invRowValues As Object() = {invoiceData.Header.KsefReferenceNumber, myNrWiersza, myTowarNazwa, myJM,
+                                myIlosc, myCenaNetto, myCenaBrutto,
+                                myKwotaOpustow, mySumaNetto, mySumaBrutto, mySumaVat,
+                                myStawkaVat, myVat15, myKursWaluty, myDataDostawy, myGTIN,
+                                myPKWiU, myCN, myPKOB, myKwotaAkcyzy, myGTU,
+                                myProcedura}
 
                             Using sqlConn2 As New SQLiteConnection(DBConnection)
                                 Dim sqlCommand2 As New SQLiteCommand(invRowSql, sqlConn2)
+                                For i = 0 To invRowValues.Length - 1
+                                    sqlCommand2.Parameters.AddWithValue("@p" & i, If(invRowValues(i), ""))
+                                Next
                                 sqlConn2.Open()
                                 sqlCommand2.ExecuteNonQuery()
                                 sqlConn2.Close()
@@ -280,8 +298,10 @@ Public Class KSEF_pobieranie
                     End If
 
                 End If
+            Catch ex As SQLiteException When ex.ResultCode = SQLiteErrorCode.Constraint
+                ' inv_KSeF_id is unique: an invoice downloaded before is already stored with its rows.
             Catch ex As Exception
-
+                LogSafe($"Wystąpił błąd podczas zapisywania faktury {invoiceData.Header.InvoiceReferenceNumber} ({invoiceData.Header.KsefReferenceNumber}): {ex.Message}")
             End Try
         Next
     End Sub

@@ -210,6 +210,8 @@ Public Class KSEF_wizualizacja
     End Sub
 
     Private Sub dgvListaFaktur_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvListaFaktur.CellClick
+        ' A header click on an empty list has no current row.
+        If dgvListaFaktur.CurrentRow Is Nothing Then Exit Sub
         paid_or_not()
 
         ShowInvoiceInGrid()
@@ -221,20 +223,20 @@ Public Class KSEF_wizualizacja
             set inv_description = @description 
             where inv_ksef_id = @ksefId"
 
+        If dgvListaFaktur.CurrentRow Is Nothing Then Exit Sub
         ' The cell is updated first because ShowInvoiceInGrid renders the note from Cells(20), not
         ' from the database.
         dgvListaFaktur.CurrentRow.Cells(20).Value = txtOpis.Text
 
-        Dim sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
-        Dim mycom2 As New SQLiteCommand(query, sqlconn2)
-        mycom2.Parameters.AddWithValue("@description", txtOpis.Text)
-        ' The row is matched by the KSeF number shown in txtNrKSeF, i.e. the invoice last loaded
-        ' by ShowInvoiceInGrid.
-        mycom2.Parameters.AddWithValue("@ksefId", txtNrKSeF.Text)
-        sqlconn2.Open()
-        mycom2.ExecuteNonQuery()
-        sqlconn2.Close()
-        sqlconn2.Dispose()
+        Using sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
+            Dim mycom2 As New SQLiteCommand(query, sqlconn2)
+            mycom2.Parameters.AddWithValue("@description", txtOpis.Text)
+            ' The row is matched by the KSeF number of the current row, whose cell is set above.
+            mycom2.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
+            sqlconn2.Open()
+            mycom2.ExecuteNonQuery()
+            sqlconn2.Close()
+        End Using
 
         ShowInvoiceInGrid()
 
@@ -250,6 +252,7 @@ Public Class KSEF_wizualizacja
 
     Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles btnPaid.Click
         Dim paid As Integer
+        If dgvListaFaktur.CurrentRow Is Nothing Then Exit Sub
         If dgvListaFaktur.CurrentRow.Cells(21).Value = 0 Then
             paid = 1
         Else
@@ -262,13 +265,13 @@ Public Class KSEF_wizualizacja
         set inv_paid = " & paid & "
         where inv_ksef_id = @ksefId"
 
-        Dim sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
-        Dim mycom2 As New SQLiteCommand(query, sqlconn2)
-        mycom2.Parameters.AddWithValue("@ksefId", txtNrKSeF.Text)
-        sqlconn2.Open()
-        mycom2.ExecuteNonQuery()
-        sqlconn2.Close()
-        sqlconn2.Dispose()
+        Using sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
+            Dim mycom2 As New SQLiteCommand(query, sqlconn2)
+            mycom2.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
+            sqlconn2.Open()
+            mycom2.ExecuteNonQuery()
+            sqlconn2.Close()
+        End Using
 
 
         ' Only this cell and the paid icons are refreshed; the grid is not reloaded, so selection
@@ -328,8 +331,9 @@ Public Class KSEF_wizualizacja
 
         If created = True Then
             RecreateJpkVat()
-            PrepareJPK()
-            SaveJPKV7()
+            ' A failed conversion or serialization has shown its error and leaves nothing to save.
+            If _jpk IsNot Nothing Then PrepareJPK()
+            If _jpkXml IsNot Nothing Then SaveJPKV7()
         Else
             MsgBox("Nie zaznaczono faktur do konwersji dla Księgowości")
         End If

@@ -99,18 +99,19 @@ Public Class Konfiguracja
             firm_ksef_token = @token,
             firm_name = @name
             WHERE firm_id = 1"
-        Dim conn As New SQLite.SQLiteConnection(Form1.ConnStringSQLite)
-        Dim cmd As New SQLite.SQLiteCommand(sqlUpdateFirms, conn)
-        cmd.Parameters.AddWithValue("@nip", txtNIP.Text)
-        ' With a DropDownList and no selection, an empty string is stored.
-        cmd.Parameters.AddWithValue("@env", txtEnv.Text)
-        cmd.Parameters.AddWithValue("@token", txtToken.Text)
-        ' The company name comes from the licence owner label, not from user input.
-        cmd.Parameters.AddWithValue("@name", txtLicenseOwner.Text)
-        conn.Open()
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        conn.Close()
+        Using conn As New SQLite.SQLiteConnection(Form1.ConnStringSQLite)
+            Dim cmd As New SQLite.SQLiteCommand(sqlUpdateFirms, conn)
+            cmd.Parameters.AddWithValue("@nip", txtNIP.Text)
+            ' With a DropDownList and no selection, an empty string is stored.
+            cmd.Parameters.AddWithValue("@env", txtEnv.Text)
+            cmd.Parameters.AddWithValue("@token", txtToken.Text)
+            ' The company name comes from the licence owner label, not from user input.
+            cmd.Parameters.AddWithValue("@name", txtLicenseOwner.Text)
+            conn.Open()
+            cmd.ExecuteNonQuery()
+            cmd.Dispose()
+            conn.Close()
+        End Using
         lblSaved.Text = "Zapisano!"
         Form1.ksef_pobieranie_load()
     End Sub
