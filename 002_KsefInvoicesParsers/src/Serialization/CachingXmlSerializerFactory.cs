@@ -11,8 +11,8 @@ namespace Ksef.Invoices.Parsers.Serialization
     public static class CachingXmlSerializerFactory
     {
         /// <summary>
-        /// One serializer per type and root element name, shared by all threads; entries are never
-        /// removed, so each distinct root stays in memory for the process lifetime.
+        /// One serializer per type, root element name and namespace, shared by all threads; entries
+        /// are never removed, so each distinct root stays in memory for the process lifetime.
         /// </summary>
         private static readonly ConcurrentDictionary<string, XmlSerializer> Cache = new ConcurrentDictionary<string, XmlSerializer>();
 
@@ -36,7 +36,7 @@ namespace Ksef.Invoices.Parsers.Serialization
             }
 
             //klucz w cache
-            string cacheKey = string.Format(CultureInfo.InvariantCulture, "{0}:{1}", type, root.ElementName);
+            string cacheKey = string.Format(CultureInfo.InvariantCulture, "{0}:{1}:{2}", type, root.Namespace, root.ElementName);
 
             //pobierz z cache, jak nie ma to utwórz
             return Cache.GetOrAdd(cacheKey, _ => new XmlSerializer(type, root));

@@ -92,9 +92,8 @@ namespace Ksef.Invoices.Parsers.Serialization
         /// <returns>Deserialized object type</returns>
         public static TModel Deserialize<TModel>(this string xml, Encoding encoding, string rootElement, string rootNamespace)
         {
-            // The string is written to the stream as UTF-8 bytes, so the encoding passed in must
-            // match UTF-8 for non-ASCII text to read back correctly.
-            using (var oStrm = GenerateStreamFromString(xml))
+            // The string is written to the stream in the encoding it is read back with.
+            using (var oStrm = GenerateStreamFromString(xml, encoding))
             using (var xReader = XmlReader.Create(new StreamReader(oStrm, encoding, false)))
             {
                 // An empty or whitespace root name falls back to the type's own root mapping;
@@ -117,10 +116,10 @@ namespace Ksef.Invoices.Parsers.Serialization
             }
         }
 
-        private static Stream GenerateStreamFromString(string stringText)
+        private static Stream GenerateStreamFromString(string stringText, Encoding encoding)
         {
             Stream stream = new MemoryStream();
-            StreamWriter writer = new StreamWriter(stream, Encoding.UTF8);
+            StreamWriter writer = new StreamWriter(stream, encoding);
             writer.Write(stringText);
             writer.Flush();
             // Rewinding is required, or the reader would start at the end and see no data.

@@ -76,6 +76,6 @@ public static class InvoiceEnumsExtension
     {
         return string.IsNullOrWhiteSpace(text)
             ? text
-            : CultureInfo.InvariantCulture.TextInfo.ToTitleCase(text.ToLower());
+            : CultureInfo.InvariantCulture.TextInfo.ToTitleCase(text.ToLowerInvariant());
     }
 }
