@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Globalization;
 using Ksef.Invoices.Services.KsefServices;
 using Ksef.Invoices.Services.Services.KsefInvoices;
 
@@ -67,5 +68,5 @@ internal static class DownloadInvoicesRequestExtensions
     /// +02:00 becomes 08:30:15.
     /// </summary>
     private static string FormatDate(DateTimeOffset date) =>
-        date.UtcDateTime.ToString("yyyy-MM-dd'T'HH:mm:ss");
+        date.UtcDateTime.ToString("yyyy-MM-dd'T'HH:mm:ss", CultureInfo.InvariantCulture);
 }

@@ -9,11 +9,8 @@ public static class DirectoryHelpers
     public static string GetExecutingAssemblyDirectory()
     {
         var codeBase = Assembly.GetExecutingAssembly().Location;
-        // Location is a plain file path; UriBuilder turns it into a file URI so that Path can be
-        // read and unescaped.
-        var uri = new UriBuilder(codeBase);
-        var path = Uri.UnescapeDataString(uri.Path);
+        // Location is a plain file path, taken as it is: '#' and '%' are ordinary characters in it.
         // Falls back to the working directory when the path has no directory part.
-        return Path.GetDirectoryName(path) ?? Directory.GetCurrentDirectory();
+        return Path.GetDirectoryName(codeBase) ?? Directory.GetCurrentDirectory();
     }
 }

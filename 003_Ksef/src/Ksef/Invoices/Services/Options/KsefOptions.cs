@@ -1,4 +1,7 @@
+using System;
 using System.ComponentModel.DataAnnotations;
+using System.Security.Cryptography;
+using System.Text;
 
 namespace Ksef.Invoices.Services.Options
 {
@@ -46,9 +49,10 @@ namespace Ksef.Invoices.Services.Options
         /// </summary>
         public static string ToSessionStoreKey(this KsefOptions options)
         {
-            // string.GetHashCode is not guaranteed stable across processes or runtimes, so a
-            // stored key may not be found later and collisions are possible.
-            return (options.AuthIdentifierValue + options.AuthToken + options.BaseApiUrl).GetHashCode().ToString();
+            // A SHA-256 of the three is the same in every process, so a session stored by an earlier
+            // run is found again.
+            using var sha256 = SHA256.Create();
+            return BitConverter.ToString(sha256.ComputeHash(Encoding.UTF8.GetBytes(options.AuthIdentifierValue + options.AuthToken + options.BaseApiUrl))).Replace("-", "");
         }
     }
 }

@@ -19,14 +19,14 @@ namespace Gtw.Svc.Online.Auth.Request
     [System.ComponentModel.DesignerCategoryAttribute("code")]
     [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true, Namespace="http://ksef.mf.gov.pl/schema/gtw/svc/online/auth/request/2021/10/01/0001")]
     [System.Xml.Serialization.XmlRootAttribute("InitSessionSignedRequest", Namespace="http://ksef.mf.gov.pl/schema/gtw/svc/online/auth/request/2021/10/01/0001")]
-    internal class InitSessionSignedRequest {
+    public class InitSessionSignedRequest {
         
         private Gtw.Svc.Online.Types.AuthorisationContextSignedType contextField;
 
         /// <remarks/>
         [System.ComponentModel.DataAnnotations.RequiredAttribute()]
         [System.Xml.Serialization.XmlElementAttribute("Context")]
-        internal Gtw.Svc.Online.Types.AuthorisationContextSignedType Context {
+        public Gtw.Svc.Online.Types.AuthorisationContextSignedType Context {
             get {
                 return this.contextField;
             }
