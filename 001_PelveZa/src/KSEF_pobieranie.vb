@@ -1,6 +1,4 @@
 Imports System.Threading
-Imports PelveZa.DbMigrations.Lib.Common
-Imports PelveZa.DbMigrations.Lib.Services
 Imports Ksef.Invoices.Parsers
 Imports Ksef.Invoices.Parsers.XsdModels.Fa2
 Imports Ksef.Invoices.Services
@@ -121,12 +119,12 @@ Public Class KSEF_pobieranie
                     Exit For
                 Next
             End If
-            Dim wplacono As String = "brak numeru"
+            Dim numerRachunku As String = "brak numeru"
             If parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing AndAlso parseResult.Value.Fa.Platnosc.RachunekBankowy.Count > 1 Then
-                wplacono = "wiele numerów"
+                numerRachunku = "wiele numerów"
             ElseIf parseResult.Value.Fa.Platnosc?.RachunekBankowy IsNot Nothing Then
                 For Each myRachunekBankowy As TRachunekBankowy In parseResult.Value.Fa.Platnosc.RachunekBankowy
-                    wplacono = myRachunekBankowy.NrRB
+                    numerRachunku = myRachunekBankowy.NrRB
                 Next
             End If
             Dim dataZaplaty As String = ""
@@ -166,7 +164,7 @@ Public Class KSEF_pobieranie
                     sqlcomm.Parameters.AddWithValue("@inv_vat", If(invoiceData.Header.vat, ""))
                     sqlcomm.Parameters.AddWithValue("@inv_brutto", If(invoiceData.Header.gross, ""))
                     sqlcomm.Parameters.AddWithValue("@inv_kod_waluty", parseResult.Value.Fa.KodWaluty.ToString)
-                    sqlcomm.Parameters.AddWithValue("@inv_account_nr", If(wplacono, ""))
+                    sqlcomm.Parameters.AddWithValue("@inv_account_nr", If(numerRachunku, ""))
                     sqlcomm.Parameters.AddWithValue("@inv_due_date", If(terminZaplaty, ""))
                     sqlcomm.Parameters.AddWithValue("@inv_payment_info", If(dataZaplaty, ""))
                     sqlcomm.Parameters.AddWithValue("@inv_date_delivery", invDateSale)
@@ -315,13 +313,13 @@ Public Class KSEF_pobieranie
             _cts.Cancel()
         Else
             _cts = New CancellationTokenSource()
-            Dim weeksFromLeft = uxDateFromField.Value.Date + uxTimeFromField.Value.TimeOfDay
-            Dim weeksFromRight = uxDateToField.Value.Date + uxTimeToField.Value.TimeOfDay
+            Dim dateFrom = uxDateFromField.Value.Date + uxTimeFromField.Value.TimeOfDay
+            Dim dateTo = uxDateToField.Value.Date + uxTimeToField.Value.TimeOfDay
 
-            Dim invoicesRequest As DownloadInvoicesRequest = New DownloadInvoicesRequest(weeksFromLeft, weeksFromRight, InvoiceDateTypes.InvoicingDate)
+            Dim invoicesRequest As DownloadInvoicesRequest = New DownloadInvoicesRequest(dateFrom, dateTo, InvoiceDateTypes.InvoicingDate)
             Dim downloader = GetServices().GetRequiredService(Of IKsefInvoicesDownloader)()
 
-            Result.Success().Tap(Sub() LogSafe($"Rozpoczynam pobieranie faktur za okres od {weeksFromLeft:yyyy-MM-dd HH:mm:ss} do {weeksFromRight: yyyy-MM-dd HH:mm:ss}")) _
+            Result.Success().Tap(Sub() LogSafe($"Rozpoczynam pobieranie faktur za okres od {dateFrom:yyyy-MM-dd HH:mm:ss} do {dateTo: yyyy-MM-dd HH:mm:ss}")) _
                      .BindTry(Function() As Task(Of Result(Of IReadOnlyCollection(Of DownloadInvoiceResponse)))
                                   Dim ksefSettings = New KsefOptions() With {
                                                                                 .BaseApiUrl = GetURI(uxEnvironmentField.Text),
@@ -333,7 +331,7 @@ Public Class KSEF_pobieranie
 
                                   Return downloader.DownloadInvoices(invoicesRequest, ksefSettings, _cts.Token)
                               End Function) _
-                    .Tap(Sub(i) LogSafe($"Znaleziono: {i.Count} faktur w zakresie dat od: {weeksFromLeft: yyyy-MM-dd HH: mm :ss} do {weeksFromRight: yyyy-MM-dd}")) _
+                    .Tap(Sub(i) LogSafe($"Znaleziono: {i.Count} faktur w zakresie dat od: {dateFrom: yyyy-MM-dd HH: mm :ss} do {dateTo: yyyy-MM-dd}")) _
                     .Tap(AddressOf DumpInvoices) _
                     .Tap(AddressOf SaveInvoices) _
                     .TapError(Sub(err) LogSafe($"Wystąpił błąd podczas pobierania faktur: {err}")) _
