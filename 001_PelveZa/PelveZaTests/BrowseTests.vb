@@ -29,14 +29,14 @@ Public Class BrowseTests
 
         Run(Sub()
                 view.txtKontrahentName.Text = ""
-                ClickOn(view.Guna2CustomCheckBox1)
+                ClickOn(view.chkSprzedaz)
             End Sub)
         Assert.Equal({"123/11/2026"}, ListedNumbers(view))
-        Run(Sub() ClickOn(view.chkDRA))
+        Run(Sub() ClickOn(view.chkZakup))
         Assert.Empty(ListedNumbers(view))
-        Run(Sub() ClickOn(view.Guna2CustomCheckBox1))
+        Run(Sub() ClickOn(view.chkSprzedaz))
         Assert.Equal({"FV/2026/11/001", "FV/2026/11/002"}, ListedNumbers(view))
-        Run(Sub() ClickOn(view.chkDRA))
+        Run(Sub() ClickOn(view.chkZakup))
     End Sub
 
     <Fact>
@@ -81,12 +81,12 @@ Public Class BrowseTests
         Run(Sub()
                 ClickRow(view, 1)
                 view.txtOpis.Text = "Zapłacić do piątku"
-                view.Guna2Button1.PerformClick()
+                view.btnZatwierdzOpis.PerformClick()
                 Assert.Contains("Zapłacić do piątku", view.wvInvoice.Text)
                 ' The arrow keys move the current row without a click: the note goes to that row.
                 view.dgvListaFaktur.CurrentCell = view.dgvListaFaktur.Rows(2).Cells(3)
                 view.txtOpis.Text = "Korekta"
-                view.Guna2Button1.PerformClick()
+                view.btnZatwierdzOpis.PerformClick()
             End Sub)
         Assert.Equal("Zapłacić do piątku", Query("select inv_description from Invoices where inv_KSeF_id = @p0", Purchase).Rows(0)(0))
         Assert.Equal("Korekta", Query("select inv_description from Invoices where inv_KSeF_id = @p0", Sale2).Rows(0)(0))
@@ -134,7 +134,7 @@ Public Class BrowseTests
                 view.btnFiltruj.PerformClick()
                 ' As the grid raises CellClick for a header click (Mono's grid raises none).
                 CallPrivate(view, "dgvListaFaktur_CellClick", view.dgvListaFaktur, New DataGridViewCellEventArgs(3, -1))
-                view.Guna2Button1.PerformClick()
+                view.btnZatwierdzOpis.PerformClick()
                 view.btnPaid.PerformClick()
                 view.txtKontrahentName.Text = ""
             End Sub)
@@ -148,9 +148,9 @@ Public Class BrowseTests
         Dim view = BrowseNovember(form)
         Dim ticks = Function() view.dgvListaFaktur.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)).ToArray()
 
-        Run(Sub() view.Guna2Button4.PerformClick())
+        Run(Sub() view.btnZaznacz.PerformClick())
         Assert.Equal({1, 1, 1}, Run(ticks))
-        Run(Sub() view.Guna2Button5.PerformClick())
+        Run(Sub() view.btnOdznacz.PerformClick())
         Assert.Equal({0, 0, 0}, Run(ticks))
     End Sub
 

@@ -35,7 +35,7 @@ Public Class DownloadTests
                 form.Konfiguracja1.txtEnv.Text = "DEMO"
                 form.Konfiguracja1.txtToken.Text = token
                 form.Konfiguracja1.txtConfigSave.PerformClick()
-                form.Guna2Button1.PerformClick()
+                form.btnPobieranie.PerformClick()
                 form.KseF_pobieranie1.uxDateFromField.Value = New Date(2026, 11, 1)
                 form.KseF_pobieranie1.uxDateToField.Value = New Date(2026, 11, 30)
                 form.KseF_pobieranie1.uxLogField.Clear()

@@ -51,8 +51,8 @@ Public Class StartTests
         Run(Sub()
                 Assert.True(form.Visible)
                 Assert.True(form.Guna2Panel1.Visible)
-                Assert.Equal({"btnPrzegladaj", "Guna2Button1", "btnKonfiguracja", "btnMinimiseToTray", "btnExit"},
-                             {form.btnPrzegladaj, form.Guna2Button1, form.btnKonfiguracja, form.btnMinimiseToTray, form.btnExit}.
+                Assert.Equal({"btnPrzegladaj", "btnPobieranie", "btnKonfiguracja", "btnMinimiseToTray", "btnExit"},
+                             {form.btnPrzegladaj, form.btnPobieranie, form.btnKonfiguracja, form.btnMinimiseToTray, form.btnExit}.
                              Where(Function(b) b.Parent Is form.Guna2Panel1 AndAlso b.Visible).Select(Function(b) b.Name))
                 Assert.Equal("ver: " & Application.ProductVersion, form.lblVer.Text)
             End Sub)

@@ -33,7 +33,7 @@ Partial Class Form1
         Me.btnMinimiseToTray = New Guna.UI2.WinForms.Guna2Button()
         Me.btnExit = New Guna.UI2.WinForms.Guna2Button()
         Me.btnPrzegladaj = New Guna.UI2.WinForms.Guna2Button()
-        Me.Guna2Button1 = New Guna.UI2.WinForms.Guna2Button()
+        Me.btnPobieranie = New Guna.UI2.WinForms.Guna2Button()
         Me.btnKonfiguracja = New Guna.UI2.WinForms.Guna2Button()
         Me.Guna2ImageButton1 = New Guna.UI2.WinForms.Guna2ImageButton()
         Me.Guna2Panel2 = New Guna.UI2.WinForms.Guna2Panel()
@@ -99,7 +99,7 @@ Partial Class Form1
         Me.Guna2Panel1.Controls.Add(Me.btnMinimiseToTray)
         Me.Guna2Panel1.Controls.Add(Me.btnExit)
         Me.Guna2Panel1.Controls.Add(Me.btnPrzegladaj)
-        Me.Guna2Panel1.Controls.Add(Me.Guna2Button1)
+        Me.Guna2Panel1.Controls.Add(Me.btnPobieranie)
         Me.Guna2Panel1.Controls.Add(Me.btnKonfiguracja)
         Me.Guna2Panel1.Controls.Add(Me.Guna2ImageButton1)
         Me.Guna2Panel1.Dock = System.Windows.Forms.DockStyle.Left
@@ -187,26 +187,26 @@ Partial Class Form1
         Me.btnPrzegladaj.Size = New System.Drawing.Size(60, 62)
         Me.btnPrzegladaj.TabIndex = 16
         '
-        'Guna2Button1
+        'btnPobieranie
         '
-        Me.Guna2Button1.BackColor = System.Drawing.Color.White
-        Me.Guna2Button1.BorderRadius = 6
-        Me.Guna2Button1.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(234, Byte), Integer))
-        Me.Guna2Button1.DisabledState.BorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button1.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button1.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
-        Me.Guna2Button1.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
-        Me.Guna2Button1.FillColor = System.Drawing.Color.White
-        Me.Guna2Button1.Font = New System.Drawing.Font("Segoe UI", 9.0!)
-        Me.Guna2Button1.ForeColor = System.Drawing.Color.White
-        Me.Guna2Button1.HoverState.FillColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(234, Byte), Integer))
-        Me.Guna2Button1.Image = My.Resources.Resources.download512
-        Me.Guna2Button1.ImageSize = New System.Drawing.Size(32, 32)
-        Me.Guna2Button1.Location = New System.Drawing.Point(12, 139)
-        Me.Guna2Button1.Margin = New System.Windows.Forms.Padding(2)
-        Me.Guna2Button1.Name = "Guna2Button1"
-        Me.Guna2Button1.Size = New System.Drawing.Size(60, 62)
-        Me.Guna2Button1.TabIndex = 5
+        Me.btnPobieranie.BackColor = System.Drawing.Color.White
+        Me.btnPobieranie.BorderRadius = 6
+        Me.btnPobieranie.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(234, Byte), Integer))
+        Me.btnPobieranie.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnPobieranie.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnPobieranie.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnPobieranie.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnPobieranie.FillColor = System.Drawing.Color.White
+        Me.btnPobieranie.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.btnPobieranie.ForeColor = System.Drawing.Color.White
+        Me.btnPobieranie.HoverState.FillColor = System.Drawing.Color.FromArgb(CType(CType(225, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(234, Byte), Integer))
+        Me.btnPobieranie.Image = My.Resources.Resources.download512
+        Me.btnPobieranie.ImageSize = New System.Drawing.Size(32, 32)
+        Me.btnPobieranie.Location = New System.Drawing.Point(12, 139)
+        Me.btnPobieranie.Margin = New System.Windows.Forms.Padding(2)
+        Me.btnPobieranie.Name = "btnPobieranie"
+        Me.btnPobieranie.Size = New System.Drawing.Size(60, 62)
+        Me.btnPobieranie.TabIndex = 5
         '
         'btnKonfiguracja
         '
@@ -396,7 +396,7 @@ Partial Class Form1
     Friend WithEvents Guna2Separator1 As Guna.UI2.WinForms.Guna2Separator
     Friend WithEvents btnKonfiguracja As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2ImageButton1 As Guna.UI2.WinForms.Guna2ImageButton
-    Friend WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnPobieranie As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents btnPrzegladaj As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents btnExit As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents lblInfoConfig As Label

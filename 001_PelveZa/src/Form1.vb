@@ -184,7 +184,7 @@ CREATE TABLE 'Invoice_rows' (
 
     End Sub
 
-    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Guna2Button1.Click
+    Private Sub btnPobieranie_Click(sender As Object, e As EventArgs) Handles btnPobieranie.Click
         Konfiguracja1.Visible = False
         KseF_wizualizacja1.Visible = False
         KseF_pobieranie1.Dock = DockStyle.Fill

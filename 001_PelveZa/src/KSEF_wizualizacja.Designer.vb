@@ -27,8 +27,8 @@ Partial Class KSEF_wizualizacja
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.btnFiltruj = New Guna.UI2.WinForms.Guna2Button()
-        Me.chkDRA = New Guna.UI2.WinForms.Guna2CustomCheckBox()
-        Me.Guna2CustomCheckBox1 = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkZakup = New Guna.UI2.WinForms.Guna2CustomCheckBox()
+        Me.chkSprzedaz = New Guna.UI2.WinForms.Guna2CustomCheckBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.txtKontrahentName = New Guna.UI2.WinForms.Guna2TextBox()
         Me.dgvListaFaktur = New Guna.UI2.WinForms.Guna2DataGridView()
@@ -46,11 +46,11 @@ Partial Class KSEF_wizualizacja
         Me.txtNrFaktury = New Guna.UI2.WinForms.Guna2TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.Guna2Button1 = New Guna.UI2.WinForms.Guna2Button()
+        Me.btnZatwierdzOpis = New Guna.UI2.WinForms.Guna2Button()
         Me.btnPaid = New Guna.UI2.WinForms.Guna2Button()
         Me.Guna2Button3 = New Guna.UI2.WinForms.Guna2Button()
-        Me.Guna2Button4 = New Guna.UI2.WinForms.Guna2Button()
-        Me.Guna2Button5 = New Guna.UI2.WinForms.Guna2Button()
+        Me.btnZaznacz = New Guna.UI2.WinForms.Guna2Button()
+        Me.btnOdznacz = New Guna.UI2.WinForms.Guna2Button()
         Me.Guna2VSeparator1 = New Guna.UI2.WinForms.Guna2VSeparator()
         Me.Guna2VSeparator2 = New Guna.UI2.WinForms.Guna2VSeparator()
         Me.uxMessageLogField = New System.Windows.Forms.TextBox()
@@ -88,43 +88,43 @@ Partial Class KSEF_wizualizacja
         Me.btnFiltruj.TabIndex = 119
         Me.btnFiltruj.Text = "Filtruj"
         '
-        'chkDRA
+        'chkZakup
         '
-        Me.chkDRA.Checked = True
-        Me.chkDRA.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDRA.CheckedState.BorderRadius = 6
-        Me.chkDRA.CheckedState.BorderThickness = 0
-        Me.chkDRA.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.chkDRA.Location = New System.Drawing.Point(219, 15)
-        Me.chkDRA.Margin = New System.Windows.Forms.Padding(2)
-        Me.chkDRA.Name = "chkDRA"
-        Me.chkDRA.Size = New System.Drawing.Size(22, 23)
-        Me.chkDRA.TabIndex = 117
-        Me.chkDRA.Tag = "'2'"
-        Me.chkDRA.Text = "test"
-        Me.chkDRA.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.chkDRA.UncheckedState.BorderRadius = 6
-        Me.chkDRA.UncheckedState.BorderThickness = 0
-        Me.chkDRA.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkZakup.Checked = True
+        Me.chkZakup.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkZakup.CheckedState.BorderRadius = 6
+        Me.chkZakup.CheckedState.BorderThickness = 0
+        Me.chkZakup.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkZakup.Location = New System.Drawing.Point(219, 15)
+        Me.chkZakup.Margin = New System.Windows.Forms.Padding(2)
+        Me.chkZakup.Name = "chkZakup"
+        Me.chkZakup.Size = New System.Drawing.Size(22, 23)
+        Me.chkZakup.TabIndex = 117
+        Me.chkZakup.Tag = "'2'"
+        Me.chkZakup.Text = "test"
+        Me.chkZakup.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkZakup.UncheckedState.BorderRadius = 6
+        Me.chkZakup.UncheckedState.BorderThickness = 0
+        Me.chkZakup.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
-        'Guna2CustomCheckBox1
+        'chkSprzedaz
         '
-        Me.Guna2CustomCheckBox1.Checked = True
-        Me.Guna2CustomCheckBox1.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Guna2CustomCheckBox1.CheckedState.BorderRadius = 6
-        Me.Guna2CustomCheckBox1.CheckedState.BorderThickness = 0
-        Me.Guna2CustomCheckBox1.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Guna2CustomCheckBox1.Location = New System.Drawing.Point(219, 45)
-        Me.Guna2CustomCheckBox1.Margin = New System.Windows.Forms.Padding(2)
-        Me.Guna2CustomCheckBox1.Name = "Guna2CustomCheckBox1"
-        Me.Guna2CustomCheckBox1.Size = New System.Drawing.Size(22, 23)
-        Me.Guna2CustomCheckBox1.TabIndex = 122
-        Me.Guna2CustomCheckBox1.Tag = "'1'"
-        Me.Guna2CustomCheckBox1.Text = "test"
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderRadius = 6
-        Me.Guna2CustomCheckBox1.UncheckedState.BorderThickness = 0
-        Me.Guna2CustomCheckBox1.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSprzedaz.Checked = True
+        Me.chkSprzedaz.CheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSprzedaz.CheckedState.BorderRadius = 6
+        Me.chkSprzedaz.CheckedState.BorderThickness = 0
+        Me.chkSprzedaz.CheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(94, Byte), Integer), CType(CType(148, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chkSprzedaz.Location = New System.Drawing.Point(219, 45)
+        Me.chkSprzedaz.Margin = New System.Windows.Forms.Padding(2)
+        Me.chkSprzedaz.Name = "chkSprzedaz"
+        Me.chkSprzedaz.Size = New System.Drawing.Size(22, 23)
+        Me.chkSprzedaz.TabIndex = 122
+        Me.chkSprzedaz.Tag = "'1'"
+        Me.chkSprzedaz.Text = "test"
+        Me.chkSprzedaz.UncheckedState.BorderColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
+        Me.chkSprzedaz.UncheckedState.BorderRadius = 6
+        Me.chkSprzedaz.UncheckedState.BorderThickness = 0
+        Me.chkSprzedaz.UncheckedState.FillColor = System.Drawing.Color.FromArgb(CType(CType(125, Byte), Integer), CType(CType(137, Byte), Integer), CType(CType(149, Byte), Integer))
         '
         'Label6
         '
@@ -516,22 +516,22 @@ Partial Class KSEF_wizualizacja
         Me.Label4.TabIndex = 118
         Me.Label4.Text = "     Zakup"
         '
-        'Guna2Button1
+        'btnZatwierdzOpis
         '
-        Me.Guna2Button1.BorderRadius = 6
-        Me.Guna2Button1.DisabledState.BorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button1.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button1.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
-        Me.Guna2Button1.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
-        Me.Guna2Button1.FillColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button1.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold)
-        Me.Guna2Button1.ForeColor = System.Drawing.Color.White
-        Me.Guna2Button1.Location = New System.Drawing.Point(656, 158)
-        Me.Guna2Button1.Margin = New System.Windows.Forms.Padding(2)
-        Me.Guna2Button1.Name = "Guna2Button1"
-        Me.Guna2Button1.Size = New System.Drawing.Size(325, 57)
-        Me.Guna2Button1.TabIndex = 154
-        Me.Guna2Button1.Text = "Zatwierdź opis"
+        Me.btnZatwierdzOpis.BorderRadius = 6
+        Me.btnZatwierdzOpis.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnZatwierdzOpis.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnZatwierdzOpis.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnZatwierdzOpis.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnZatwierdzOpis.FillColor = System.Drawing.Color.DarkGray
+        Me.btnZatwierdzOpis.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.btnZatwierdzOpis.ForeColor = System.Drawing.Color.White
+        Me.btnZatwierdzOpis.Location = New System.Drawing.Point(656, 158)
+        Me.btnZatwierdzOpis.Margin = New System.Windows.Forms.Padding(2)
+        Me.btnZatwierdzOpis.Name = "btnZatwierdzOpis"
+        Me.btnZatwierdzOpis.Size = New System.Drawing.Size(325, 57)
+        Me.btnZatwierdzOpis.TabIndex = 154
+        Me.btnZatwierdzOpis.Text = "Zatwierdź opis"
         '
         'btnPaid
         '
@@ -567,39 +567,39 @@ Partial Class KSEF_wizualizacja
         Me.Guna2Button3.TabIndex = 157
         Me.Guna2Button3.Text = "Przekaż do księgowości"
         '
-        'Guna2Button4
+        'btnZaznacz
         '
-        Me.Guna2Button4.BorderRadius = 6
-        Me.Guna2Button4.DisabledState.BorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button4.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button4.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
-        Me.Guna2Button4.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
-        Me.Guna2Button4.FillColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button4.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Guna2Button4.ForeColor = System.Drawing.Color.White
-        Me.Guna2Button4.Location = New System.Drawing.Point(20, 11)
-        Me.Guna2Button4.Margin = New System.Windows.Forms.Padding(2)
-        Me.Guna2Button4.Name = "Guna2Button4"
-        Me.Guna2Button4.Size = New System.Drawing.Size(83, 57)
-        Me.Guna2Button4.TabIndex = 158
-        Me.Guna2Button4.Text = "Zaznacz"
+        Me.btnZaznacz.BorderRadius = 6
+        Me.btnZaznacz.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnZaznacz.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnZaznacz.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnZaznacz.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnZaznacz.FillColor = System.Drawing.Color.DarkGray
+        Me.btnZaznacz.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.btnZaznacz.ForeColor = System.Drawing.Color.White
+        Me.btnZaznacz.Location = New System.Drawing.Point(20, 11)
+        Me.btnZaznacz.Margin = New System.Windows.Forms.Padding(2)
+        Me.btnZaznacz.Name = "btnZaznacz"
+        Me.btnZaznacz.Size = New System.Drawing.Size(83, 57)
+        Me.btnZaznacz.TabIndex = 158
+        Me.btnZaznacz.Text = "Zaznacz"
         '
-        'Guna2Button5
+        'btnOdznacz
         '
-        Me.Guna2Button5.BorderRadius = 6
-        Me.Guna2Button5.DisabledState.BorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button5.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button5.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
-        Me.Guna2Button5.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
-        Me.Guna2Button5.FillColor = System.Drawing.Color.DarkGray
-        Me.Guna2Button5.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.Guna2Button5.ForeColor = System.Drawing.Color.White
-        Me.Guna2Button5.Location = New System.Drawing.Point(110, 11)
-        Me.Guna2Button5.Margin = New System.Windows.Forms.Padding(2)
-        Me.Guna2Button5.Name = "Guna2Button5"
-        Me.Guna2Button5.Size = New System.Drawing.Size(83, 57)
-        Me.Guna2Button5.TabIndex = 159
-        Me.Guna2Button5.Text = "Odznacz"
+        Me.btnOdznacz.BorderRadius = 6
+        Me.btnOdznacz.DisabledState.BorderColor = System.Drawing.Color.DarkGray
+        Me.btnOdznacz.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
+        Me.btnOdznacz.DisabledState.FillColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+        Me.btnOdznacz.DisabledState.ForeColor = System.Drawing.Color.FromArgb(CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer), CType(CType(141, Byte), Integer))
+        Me.btnOdznacz.FillColor = System.Drawing.Color.DarkGray
+        Me.btnOdznacz.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.btnOdznacz.ForeColor = System.Drawing.Color.White
+        Me.btnOdznacz.Location = New System.Drawing.Point(110, 11)
+        Me.btnOdznacz.Margin = New System.Windows.Forms.Padding(2)
+        Me.btnOdznacz.Name = "btnOdznacz"
+        Me.btnOdznacz.Size = New System.Drawing.Size(83, 57)
+        Me.btnOdznacz.TabIndex = 159
+        Me.btnOdznacz.Text = "Odznacz"
         '
         'Guna2VSeparator1
         '
@@ -655,11 +655,11 @@ Partial Class KSEF_wizualizacja
         Me.Controls.Add(Me.uxMessageLogField)
         Me.Controls.Add(Me.Guna2VSeparator2)
         Me.Controls.Add(Me.Guna2VSeparator1)
-        Me.Controls.Add(Me.Guna2Button5)
-        Me.Controls.Add(Me.Guna2Button4)
+        Me.Controls.Add(Me.btnOdznacz)
+        Me.Controls.Add(Me.btnZaznacz)
         Me.Controls.Add(Me.Guna2Button3)
         Me.Controls.Add(Me.btnPaid)
-        Me.Controls.Add(Me.Guna2Button1)
+        Me.Controls.Add(Me.btnZatwierdzOpis)
         Me.Controls.Add(Me.txtNrKSeF)
         Me.Controls.Add(Me.wvInvoice)
         Me.Controls.Add(Me.dgvListaFaktur)
@@ -676,11 +676,11 @@ Partial Class KSEF_wizualizacja
         Me.Controls.Add(Me.txtKontrahentName)
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Guna2CustomCheckBox1)
+        Me.Controls.Add(Me.chkSprzedaz)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.btnFiltruj)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.chkDRA)
+        Me.Controls.Add(Me.chkZakup)
         Me.Name = "KSEF_wizualizacja"
         Me.Size = New System.Drawing.Size(1823, 735)
         CType(Me.dgvListaFaktur, System.ComponentModel.ISupportInitialize).EndInit()
@@ -693,9 +693,9 @@ Partial Class KSEF_wizualizacja
     Friend WithEvents Label10 As Label
     Friend WithEvents btnFiltruj As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Label4 As Label
-    Friend WithEvents chkDRA As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkZakup As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents Guna2CustomCheckBox1 As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents chkSprzedaz As Guna.UI2.WinForms.Guna2CustomCheckBox
     Friend WithEvents Label6 As Label
     Friend WithEvents txtKontrahentName As Guna.UI2.WinForms.Guna2TextBox
     Friend WithEvents txtNrFaktury As Guna.UI2.WinForms.Guna2TextBox
@@ -711,11 +711,11 @@ Partial Class KSEF_wizualizacja
     Friend WithEvents dgvListaFaktur As Guna.UI2.WinForms.Guna2DataGridView
     Friend WithEvents wvInvoice As Microsoft.Web.WebView2.WinForms.WebView2
     Friend WithEvents txtNrKSeF As Guna.UI2.WinForms.Guna2TextBox
-    Friend WithEvents Guna2Button1 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnZatwierdzOpis As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents btnPaid As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2Button3 As Guna.UI2.WinForms.Guna2Button
-    Friend WithEvents Guna2Button4 As Guna.UI2.WinForms.Guna2Button
-    Friend WithEvents Guna2Button5 As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnZaznacz As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnOdznacz As Guna.UI2.WinForms.Guna2Button
     Friend WithEvents Guna2VSeparator1 As Guna.UI2.WinForms.Guna2VSeparator
     Friend WithEvents Guna2VSeparator2 As Guna.UI2.WinForms.Guna2VSeparator
     Friend WithEvents uxMessageLogField As TextBox

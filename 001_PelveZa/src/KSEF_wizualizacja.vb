@@ -45,26 +45,26 @@ Public Class KSEF_wizualizacja
             and inv_date_issue between @dateFrom AND @dateTo
             order by 8"
 
-        Dim sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
-        Dim mycom2 As New SQLiteCommand(query, sqlconn2)
+        Dim sqlconn As New SQLiteConnection(Form1.ConnStringSQLite)
+        Dim sqlcomm As New SQLiteCommand(query, sqlconn)
         ' Wildcards on both sides make an empty filter match every row whose contractor name is
         ' not NULL.
-        mycom2.Parameters.AddWithValue("@kontrahentName", "%" & txtKontrahentName.Text & "%")
-        mycom2.Parameters.AddWithValue("@dateFrom", Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss"))
-        mycom2.Parameters.AddWithValue("@dateTo", Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss"))
-        Dim mydat2 As New SQLiteDataAdapter
-        Dim mytat2 As New DataTable
+        sqlcomm.Parameters.AddWithValue("@kontrahentName", "%" & txtKontrahentName.Text & "%")
+        sqlcomm.Parameters.AddWithValue("@dateFrom", Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss"))
+        sqlcomm.Parameters.AddWithValue("@dateTo", Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss"))
+        Dim adapter As New SQLiteDataAdapter
+        Dim invoicesTable As New DataTable
 
-        mydat2.SelectCommand = mycom2
+        adapter.SelectCommand = sqlcomm
         ' Fill opens and closes the connection itself, which is why it is never opened here.
-        mydat2.Fill(mytat2)
-        dgvListaFaktur.DataSource = mytat2
+        adapter.Fill(invoicesTable)
+        dgvListaFaktur.DataSource = invoicesTable
 
-        Dim column2 As New DataGridViewImageColumn()
-        column2.Name = "Rodzaj"
+        Dim typeIconColumn As New DataGridViewImageColumn()
+        typeIconColumn.Name = "Rodzaj"
         ' Index 7 places the icon right after inv_type, which is index 6 before the checkbox
         ' column is added.
-        dgvListaFaktur.Columns.Insert(7, column2)
+        dgvListaFaktur.Columns.Insert(7, typeIconColumn)
 
         For Each row In dgvListaFaktur.Rows
             If row.cells(6).value = "1" Then
@@ -104,16 +104,16 @@ Public Class KSEF_wizualizacja
         dgvListaFaktur.Columns(20).Visible = False
         dgvListaFaktur.Columns(21).Visible = False
 
-        Dim column3 As New DataGridViewImageColumn()
-        column3.Name = "Zapł?"
+        Dim paidIconColumn As New DataGridViewImageColumn()
+        paidIconColumn.Name = "Zapł?"
         ' Index 22 puts the paid icon right after inv_paid (21), pushing inv_sent_to_accounting to
         ' 23.
-        dgvListaFaktur.Columns.Insert(22, column3)
+        dgvListaFaktur.Columns.Insert(22, paidIconColumn)
         dgvListaFaktur.Columns(22).Width = 40
         dgvListaFaktur.Columns(23).Visible = False
-        Dim column4 As New DataGridViewImageColumn()
-        column4.Name = "Księg?"
-        dgvListaFaktur.Columns.Insert(24, column4)
+        Dim accountingIconColumn As New DataGridViewImageColumn()
+        accountingIconColumn.Name = "Księg?"
+        dgvListaFaktur.Columns.Insert(24, accountingIconColumn)
         dgvListaFaktur.Columns(24).Width = 40
 
         For Each row In dgvListaFaktur.Rows
@@ -129,8 +129,8 @@ Public Class KSEF_wizualizacja
             End If
         Next
 
-        mycom2.Dispose()
-        sqlconn2.Close()
+        sqlcomm.Dispose()
+        sqlconn.Close()
 
     End Sub
 
@@ -164,7 +164,7 @@ Public Class KSEF_wizualizacja
         show_invoice_list()
     End Sub
 
-    Private Sub Guna2CustomCheckBox1_Click(sender As Object, e As EventArgs) Handles Guna2CustomCheckBox1.Click
+    Private Sub chkSprzedaz_Click(sender As Object, e As EventArgs) Handles chkSprzedaz.Click
         btnFiltruj_Click(Me, e)
     End Sub
 
@@ -217,7 +217,7 @@ Public Class KSEF_wizualizacja
         ShowInvoiceInGrid()
     End Sub
 
-    Private Sub Guna2Button1_Click(sender As Object, e As EventArgs) Handles Guna2Button1.Click
+    Private Sub btnZatwierdzOpis_Click(sender As Object, e As EventArgs) Handles btnZatwierdzOpis.Click
         Dim query As String
         query = "update invoices
             set inv_description = @description 
@@ -228,14 +228,14 @@ Public Class KSEF_wizualizacja
         ' from the database.
         dgvListaFaktur.CurrentRow.Cells(20).Value = txtOpis.Text
 
-        Using sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
-            Dim mycom2 As New SQLiteCommand(query, sqlconn2)
-            mycom2.Parameters.AddWithValue("@description", txtOpis.Text)
+        Using sqlconn As New SQLiteConnection(Form1.ConnStringSQLite)
+            Dim sqlcomm As New SQLiteCommand(query, sqlconn)
+            sqlcomm.Parameters.AddWithValue("@description", txtOpis.Text)
             ' The row is matched by the KSeF number of the current row, whose cell is set above.
-            mycom2.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
-            sqlconn2.Open()
-            mycom2.ExecuteNonQuery()
-            sqlconn2.Close()
+            sqlcomm.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
+            sqlconn.Open()
+            sqlcomm.ExecuteNonQuery()
+            sqlconn.Close()
         End Using
 
         ShowInvoiceInGrid()
@@ -246,11 +246,11 @@ Public Class KSEF_wizualizacja
 
     End Sub
 
-    Private Sub chkDRA_Click(sender As Object, e As EventArgs) Handles chkDRA.Click
+    Private Sub chkZakup_Click(sender As Object, e As EventArgs) Handles chkZakup.Click
         btnFiltruj_Click(Me, e)
     End Sub
 
-    Private Sub Guna2Button2_Click(sender As Object, e As EventArgs) Handles btnPaid.Click
+    Private Sub btnPaid_Click(sender As Object, e As EventArgs) Handles btnPaid.Click
         Dim paid As Integer
         If dgvListaFaktur.CurrentRow Is Nothing Then Exit Sub
         If dgvListaFaktur.CurrentRow.Cells(21).Value = 0 Then
@@ -265,12 +265,12 @@ Public Class KSEF_wizualizacja
         set inv_paid = " & paid & "
         where inv_ksef_id = @ksefId"
 
-        Using sqlconn2 As New SQLiteConnection(Form1.ConnStringSQLite)
-            Dim mycom2 As New SQLiteCommand(query, sqlconn2)
-            mycom2.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
-            sqlconn2.Open()
-            mycom2.ExecuteNonQuery()
-            sqlconn2.Close()
+        Using sqlconn As New SQLiteConnection(Form1.ConnStringSQLite)
+            Dim sqlcomm As New SQLiteCommand(query, sqlconn)
+            sqlcomm.Parameters.AddWithValue("@ksefId", dgvListaFaktur.CurrentRow.Cells(4).Value)
+            sqlconn.Open()
+            sqlcomm.ExecuteNonQuery()
+            sqlconn.Close()
         End Using
 
 
@@ -290,13 +290,13 @@ Public Class KSEF_wizualizacja
 
     End Sub
 
-    Private Sub Guna2Button4_Click(sender As Object, e As EventArgs) Handles Guna2Button4.Click
+    Private Sub btnZaznacz_Click(sender As Object, e As EventArgs) Handles btnZaznacz.Click
         For Each row In dgvListaFaktur.Rows
             row.cells(0).value = 1
         Next
     End Sub
 
-    Private Sub Guna2Button5_Click(sender As Object, e As EventArgs) Handles Guna2Button5.Click
+    Private Sub btnOdznacz_Click(sender As Object, e As EventArgs) Handles btnOdznacz.Click
         For Each row In dgvListaFaktur.Rows
             row.cells(0).value = 0
         Next
@@ -423,8 +423,7 @@ Public Class KSEF_wizualizacja
     Private Sub ExportJson()
         Try
             Using conn = ConnectToSqlite()
-                Dim tabelName As String = "invoices"
-                Dim json As String = conn.TableToJson(tabelName, "where inv_date_issue between  '" & Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss") & "' AND '" & Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss") & "'")
+                Dim json As String = conn.TableToJson("invoices", "where inv_date_issue between  '" & Format(uxDateFromField.Value, "yyyy-MM-dd HH:mm:ss") & "' AND '" & Format(uxDateToField.Value, "yyyy-MM-dd HH:mm:ss") & "'")
 
                 ' Output shorter than 10 characters is treated as no data and is not written.
                 If String.IsNullOrWhiteSpace(json) OrElse json.Length < 10 Then
@@ -494,11 +493,11 @@ Public Class KSEF_wizualizacja
     Private Async Sub ShowInvoiceInGrid()
         Try
             Dim xml As String = dgvListaFaktur.CurrentRow.Cells(14).Value
-            Dim ver = dgvListaFaktur.CurrentRow.Cells(4).Value
+            Dim ksefNumber = dgvListaFaktur.CurrentRow.Cells(4).Value
             ' The transform runs before any field is filled. If it throws, the text boxes keep the
             ' previous invoice, including txtNrKSeF, which the note and paid buttons use as their
             ' key.
-            Dim html = XmlToHtmlTransformer.Transform(xml, ver, dgvListaFaktur.CurrentRow.Cells(20).Value)
+            Dim html = XmlToHtmlTransformer.Transform(xml, ksefNumber, dgvListaFaktur.CurrentRow.Cells(20).Value)
 
             ' NavigateToString needs CoreWebView2 to exist, and this call can be repeated once it
             ' has been created.
