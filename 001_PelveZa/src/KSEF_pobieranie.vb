@@ -57,7 +57,6 @@ Public Class KSEF_pobieranie
 
 
     Private Function GetCertificatePath(environment As String) As String
-        GetCertificatePath = ""
         If environment = "TEST" Then
             Return ".\Certificates\env_test_publicKey.pem"
         ElseIf environment = "DEMO" Then
@@ -68,7 +67,6 @@ Public Class KSEF_pobieranie
     End Function
 
     Private Function GetURI(environment As String) As String
-        GetURI = ""
         ' The appSettings key KsefApiUrl, when set, replaces the address of every environment.
         Dim ksefApiUrl As String = Configuration.ConfigurationManager.AppSettings("KsefApiUrl")
         If Not String.IsNullOrEmpty(ksefApiUrl) Then Return ksefApiUrl
@@ -190,28 +188,28 @@ Public Class KSEF_pobieranie
                     myCN As String, myPKOB As String, myKwotaAkcyzy As Double = 0, myGTU As String = "", myProcedura As String = ""
 
                 If parseResult.Value.Fa.FaWiersz.Count > 0 Then
-                    For Each invRows As FakturaFaFaWiersz In parseResult.Value.Fa.FaWiersz
-                        myNrWiersza = invRows.NrWierszaFa
-                        myTowarNazwa = invRows.P_7
-                        myJM = invRows.P_8A
-                        myIlosc = If(invRows.P_8BSpecified, Convert.ToDouble(invRows.P_8B), 0)
-                        myCenaNetto = If(invRows.P_9ASpecified, Convert.ToDouble(invRows.P_9A), 0)
-                        myCenaBrutto = If(invRows.P_9BSpecified, Convert.ToDouble(invRows.P_9B), 0)
-                        myKwotaOpustow = If(invRows.P_10Specified, Convert.ToDouble(invRows.P_10), 0)
-                        mySumaNetto = If(invRows.P_11Specified, Convert.ToDouble(invRows.P_11), 0)
-                        mySumaBrutto = If(invRows.P_11ASpecified, Convert.ToDouble(invRows.P_11A), 0)
-                        mySumaVat = If(invRows.P_11VatSpecified, Convert.ToDouble(invRows.P_11Vat), 0)
-                        myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12, invRows.P_12Specified, Function(p) CStr(CInt(p)))
-                        myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12_Zal_15, invRows.P_12_Zal_15Specified, Function(p) "Tak")
-                        myKursWaluty = If(invRows.KursWalutySpecified, invRows.KursWaluty, "")
-                        myDataDostawy = If(invRows.P_6ASpecified, invRows.P_6A.ToString("yyyy-MM-dd"), "")
-                        myGTIN = invRows.GTIN
-                        myPKWiU = invRows.PKWiU
-                        myCN = invRows.CN
-                        myPKOB = invRows.PKOB
-                        myKwotaAkcyzy = If(invRows.KwotaAkcyzySpecified, Convert.ToDouble(invRows.KwotaAkcyzy), 0)
-                        myGTU = If(invRows.GTUSpecified, invRows.GTU, "")
-                        myProcedura = If(invRows.ProceduraSpecified, invRows.Procedura, "")
+                    For Each invRow As FakturaFaFaWiersz In parseResult.Value.Fa.FaWiersz
+                        myNrWiersza = invRow.NrWierszaFa
+                        myTowarNazwa = invRow.P_7
+                        myJM = invRow.P_8A
+                        myIlosc = If(invRow.P_8BSpecified, Convert.ToDouble(invRow.P_8B), 0)
+                        myCenaNetto = If(invRow.P_9ASpecified, Convert.ToDouble(invRow.P_9A), 0)
+                        myCenaBrutto = If(invRow.P_9BSpecified, Convert.ToDouble(invRow.P_9B), 0)
+                        myKwotaOpustow = If(invRow.P_10Specified, Convert.ToDouble(invRow.P_10), 0)
+                        mySumaNetto = If(invRow.P_11Specified, Convert.ToDouble(invRow.P_11), 0)
+                        mySumaBrutto = If(invRow.P_11ASpecified, Convert.ToDouble(invRow.P_11A), 0)
+                        mySumaVat = If(invRow.P_11VatSpecified, Convert.ToDouble(invRow.P_11Vat), 0)
+                        myStawkaVat = InvoiceEnumsExtension.GetDescription(invRow.P_12, invRow.P_12Specified, Function(p) CStr(CInt(p)))
+                        myVat15 = InvoiceEnumsExtension.GetDescription(invRow.P_12_Zal_15, invRow.P_12_Zal_15Specified, Function(p) "Tak")
+                        myKursWaluty = If(invRow.KursWalutySpecified, invRow.KursWaluty, "")
+                        myDataDostawy = If(invRow.P_6ASpecified, invRow.P_6A.ToString("yyyy-MM-dd"), "")
+                        myGTIN = invRow.GTIN
+                        myPKWiU = invRow.PKWiU
+                        myCN = invRow.CN
+                        myPKOB = invRow.PKOB
+                        myKwotaAkcyzy = If(invRow.KwotaAkcyzySpecified, Convert.ToDouble(invRow.KwotaAkcyzy), 0)
+                        myGTU = If(invRow.GTUSpecified, invRow.GTU, "")
+                        myProcedura = If(invRow.ProceduraSpecified, invRow.Procedura, "")
 
                         Dim invRowSql As String = "Insert into invoice_rows 
                 (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
@@ -245,23 +243,23 @@ Public Class KSEF_pobieranie
                     Next
                 ElseIf parseResult.Value.Fa.Zamowienie IsNot Nothing Then
                     If parseResult.Value.Fa.Zamowienie.ZamowienieWiersz.Count > 0 Then
-                        For Each invRows As FakturaFaZamowienieZamowienieWiersz In parseResult.Value.Fa.Zamowienie.ZamowienieWiersz
-                            myNrWiersza = invRows.NrWierszaZam
-                            myTowarNazwa = invRows.P_7Z
-                            myJM = invRows.P_8AZ
-                            myIlosc = If(invRows.P_8BZSpecified, Convert.ToDouble(invRows.P_8BZ), 0)
-                            myCenaNetto = If(invRows.P_9AZSpecified, Convert.ToDouble(invRows.P_9AZ), 0)
-                            mySumaNetto = If(invRows.P_11NettoZSpecified, Convert.ToDouble(invRows.P_11NettoZ), 0)
-                            mySumaVat = If(invRows.P_11VatZSpecified, Convert.ToDouble(invRows.P_11VatZ), 0)
-                            myStawkaVat = InvoiceEnumsExtension.GetDescription(invRows.P_12Z, invRows.P_12ZSpecified, Function(p) CStr(CInt(p)))
-                            myVat15 = InvoiceEnumsExtension.GetDescription(invRows.P_12Z_Zal_15, invRows.P_12Z_Zal_15Specified, Function(p) "Tak")
-                            myGTIN = invRows.GTINZ
-                            myPKWiU = invRows.PKWiUZ
-                            myCN = invRows.CNZ
-                            myPKOB = invRows.PKOBZ
-                            myKwotaAkcyzy = If(invRows.KwotaAkcyzyZSpecified, Convert.ToDouble(invRows.KwotaAkcyzyZ), 0)
-                            myGTU = If(invRows.GTUZSpecified, invRows.GTUZ, "")
-                            myProcedura = If(invRows.ProceduraZSpecified, invRows.ProceduraZ, "")
+                        For Each invRow As FakturaFaZamowienieZamowienieWiersz In parseResult.Value.Fa.Zamowienie.ZamowienieWiersz
+                            myNrWiersza = invRow.NrWierszaZam
+                            myTowarNazwa = invRow.P_7Z
+                            myJM = invRow.P_8AZ
+                            myIlosc = If(invRow.P_8BZSpecified, Convert.ToDouble(invRow.P_8BZ), 0)
+                            myCenaNetto = If(invRow.P_9AZSpecified, Convert.ToDouble(invRow.P_9AZ), 0)
+                            mySumaNetto = If(invRow.P_11NettoZSpecified, Convert.ToDouble(invRow.P_11NettoZ), 0)
+                            mySumaVat = If(invRow.P_11VatZSpecified, Convert.ToDouble(invRow.P_11VatZ), 0)
+                            myStawkaVat = InvoiceEnumsExtension.GetDescription(invRow.P_12Z, invRow.P_12ZSpecified, Function(p) CStr(CInt(p)))
+                            myVat15 = InvoiceEnumsExtension.GetDescription(invRow.P_12Z_Zal_15, invRow.P_12Z_Zal_15Specified, Function(p) "Tak")
+                            myGTIN = invRow.GTINZ
+                            myPKWiU = invRow.PKWiUZ
+                            myCN = invRow.CNZ
+                            myPKOB = invRow.PKOBZ
+                            myKwotaAkcyzy = If(invRow.KwotaAkcyzyZSpecified, Convert.ToDouble(invRow.KwotaAkcyzyZ), 0)
+                            myGTU = If(invRow.GTUZSpecified, invRow.GTUZ, "")
+                            myProcedura = If(invRow.ProceduraZSpecified, invRow.ProceduraZ, "")
 
                             Dim invRowSql As String = "Insert into invoice_rows 
                 (inv_KSEF_id, inv_row_lp, inv_row_nazwa, inv_row_miara, 
