@@ -93,8 +93,8 @@ namespace Ksef.Invoices.Parsers.Serialization
         public static TModel Deserialize<TModel>(this string xml, Encoding encoding, string rootElement, string rootNamespace)
         {
             // The string is written to the stream in the encoding it is read back with.
-            using (var oStrm = GenerateStreamFromString(xml, encoding))
-            using (var xReader = XmlReader.Create(new StreamReader(oStrm, encoding, false)))
+            using (var stream = GenerateStreamFromString(xml, encoding))
+            using (var reader = XmlReader.Create(new StreamReader(stream, encoding, false)))
             {
                 // An empty or whitespace root name falls back to the type's own root mapping;
                 // otherwise the given name and namespace override it.
@@ -104,7 +104,7 @@ namespace Ksef.Invoices.Parsers.Serialization
 
                 try
                 {
-                    return (TModel)serializer.Deserialize(xReader);
+                    return (TModel)serializer.Deserialize(reader);
                 }
                 catch (InvalidOperationException ex)
                 {

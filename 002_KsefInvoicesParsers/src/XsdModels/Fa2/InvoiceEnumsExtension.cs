@@ -5,7 +5,6 @@ using System.ComponentModel;
 using System.Globalization;
 using System.Linq;
 using System.Reflection;
-using Ksef.Invoices.Parsers.XsdModels.Fa2;
 
 namespace Ksef.Invoices.Parsers.XsdModels.Fa2;
 
@@ -60,13 +59,11 @@ public static class InvoiceEnumsExtension
 
     private static string? GetDescription<TEnum>(TEnum value) where TEnum : System.Enum
     {
-        var descriptions = value
+        return value
             .GetType()?
             .GetMember(value.ToString())?[0]
             .GetCustomAttribute<DescriptionAttribute>()?
             .Description;
-            
-        return descriptions;
     }
 
     /// <summary>
