@@ -8,9 +8,9 @@ public static class DirectoryHelpers
 {
     public static string GetExecutingAssemblyDirectory()
     {
-        var codeBase = Assembly.GetExecutingAssembly().Location;
+        var location = Assembly.GetExecutingAssembly().Location;
         // Location is a plain file path, taken as it is: '#' and '%' are ordinary characters in it.
         // Falls back to the working directory when the path has no directory part.
-        return Path.GetDirectoryName(codeBase) ?? Directory.GetCurrentDirectory();
+        return Path.GetDirectoryName(location) ?? Directory.GetCurrentDirectory();
     }
 }

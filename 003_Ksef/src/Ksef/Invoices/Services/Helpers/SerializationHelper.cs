@@ -30,7 +30,6 @@ internal static class SerializationHelper
         namespaces.Add("ns2", "http://ksef.mf.gov.pl/schema/gtw/svc/types/2021/10/01/0001");
         using var stringWriter = new EncodedStringWriter(Encoding.UTF8);
         serializer.Serialize(stringWriter, model, namespaces);
-        var serializedText = stringWriter.ToString();
-        return serializedText;
+        return stringWriter.ToString();
     }
 }

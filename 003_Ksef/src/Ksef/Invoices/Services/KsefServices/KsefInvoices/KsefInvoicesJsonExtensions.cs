@@ -47,13 +47,12 @@ internal static class KsefQueryInvoicesResponseExtensions
     /// </summary>
     public static KsefInvoiceHeader[] ToInvoicesHeaders(this KsefQueryInvoicesResponse response, KsefInvoiceSubject subject)
     {
-        var headers = response.invoiceHeaderList.Select(invoiceHeader => ToInvoiceHeader(invoiceHeader, subject)).ToArray();
-        return headers;
+        return response.invoiceHeaderList.Select(invoiceHeader => ToInvoiceHeader(invoiceHeader, subject)).ToArray();
     }
 
     private static KsefInvoiceHeader ToInvoiceHeader(Invoiceheaderlist invoiceHeader, KsefInvoiceSubject subject)
     {
-        var header = new KsefInvoiceHeader(
+        return new KsefInvoiceHeader(
             invoiceHeader.invoiceReferenceNumber,
             invoiceHeader.ksefReferenceNumber,
             SubjectTypeToInvoiceTypeMap[subject],
@@ -62,6 +61,5 @@ internal static class KsefQueryInvoicesResponseExtensions
             invoiceHeader.gross,
             invoiceHeader.currency,
             invoiceHeader.invoiceType);
-        return header;
     }
 }

@@ -32,10 +32,9 @@ namespace Ksef.Invoices.Services.KsefServices.KsefSessions
             // A null key is looked up as an empty string, so it is treated as an ordinary missing
             // key.
             GetSessions().TryGetValue(key ?? "", out var session);
-            var result = Result.Success(session)
+            return Result.Success(session)
                 .EnsureNotNull("Session not found")
                 .Ensure(NotExpired);
-            return result;
         }
 
         public void StoreSession(KsefSession session)
@@ -50,8 +49,8 @@ namespace Ksef.Invoices.Services.KsefServices.KsefSessions
         /// </summary>
         private Result NotExpired(KsefSession session)
         {
-            var refreshTokenDate = DateTimeOffset.FromUnixTimeMilliseconds(session.TimestampMilliseconds).UtcDateTime;
-            if (DateTime.UtcNow.Subtract(refreshTokenDate).TotalMinutes >= 60)
+            var sessionDate = DateTimeOffset.FromUnixTimeMilliseconds(session.TimestampMilliseconds).UtcDateTime;
+            if (DateTime.UtcNow.Subtract(sessionDate).TotalMinutes >= 60)
             {
                 DeleteSession(session);
                 return Result.Failure("Session File Expired");
