@@ -6,7 +6,6 @@ using Ksef.Invoices.Parsers;
 using Ksef.Invoices.Parsers.XsdModels.Fa2;
 using Ksef.Invoices.Transformers.JpkVat.Models;
 using Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2;
-using JpkPodmiot1 = Ksef.Invoices.Transformers.JpkVat.XsdModels.JPKV7M2.JPKPodmiot1;
 
 namespace Ksef.Invoices.Transformers.JpkVat;
 
@@ -254,25 +253,25 @@ public static class XmlToJpk
         }
     }
 
-    private static JpkPodmiot1 GetTaxPayer(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices, string taxIdentifier)
+    private static JPKPodmiot1 GetTaxPayer(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices, string taxIdentifier)
     {
         // The seller side wins when the identifier appears on both sides. If neither side matches,
         // the result is an empty entity rather than null.
-        var tp = invoices.GetTaxPayerFromSellerSide(taxIdentifier)
+        var taxPayer = invoices.GetTaxPayerFromSellerSide(taxIdentifier)
                  ?? invoices.GetTaxPayerFromBuyerSide(taxIdentifier)
-                 ?? new JpkPodmiot1 { OsobaNiefizyczna = new() };
+                 ?? new JPKPodmiot1 { OsobaNiefizyczna = new() };
 
         // A blank email is replaced with a placeholder, so the returned entity always has a
         // non-empty Email.
-        if (string.IsNullOrWhiteSpace(tp.OsobaNiefizyczna.Email)) tp.OsobaNiefizyczna.Email = "brak.email@dev.null";
+        if (string.IsNullOrWhiteSpace(taxPayer.OsobaNiefizyczna.Email)) taxPayer.OsobaNiefizyczna.Email = "brak.email@dev.null";
 
-        return tp;
+        return taxPayer;
     }
 
-    private static JpkPodmiot1 GetTaxPayerFromBuyerSide(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices,
+    private static JPKPodmiot1 GetTaxPayerFromBuyerSide(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices,
         string taxIdentifier)
     {
-        var p = invoices
+        var subject = invoices
             .Where(i => i.InvoiceType == KsefInvoiceTypes.Buy)
             .Where(i => i.Invoice.Value?.Podmiot2?.DaneIdentyfikacyjne is not null)
             .Where(i => i.Invoice.Value.Podmiot2.DaneIdentyfikacyjne.NIP == taxIdentifier
@@ -280,40 +279,40 @@ public static class XmlToJpk
             .Select(i => i.Invoice.Value.Podmiot2)
             .FirstOrDefault();
 
-        if (p is null) return null;
+        if (subject is null) return null;
 
-        return new JpkPodmiot1
+        return new JPKPodmiot1
             {
                 OsobaNiefizyczna = new()
                 {
-                    NIP = p.DaneIdentyfikacyjne.NIP,
-                    PelnaNazwa = p.DaneIdentyfikacyjne.Nazwa,
-                    Email = p.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Email))?.Email,
-                    Telefon = p.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Telefon))?.Telefon
+                    NIP = subject.DaneIdentyfikacyjne.NIP,
+                    PelnaNazwa = subject.DaneIdentyfikacyjne.Nazwa,
+                    Email = subject.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Email))?.Email,
+                    Telefon = subject.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Telefon))?.Telefon
                 }
             };
     }
 
-    private static JpkPodmiot1 GetTaxPayerFromSellerSide(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices,
+    private static JPKPodmiot1 GetTaxPayerFromSellerSide(this IEnumerable<KsefInvoiceParsedData<Faktura>> invoices,
         string taxIdentifier)
     {
-        var p = invoices
+        var subject = invoices
             .Where(i => i.InvoiceType == KsefInvoiceTypes.Sell)
             .Where(i => i.Invoice.Value?.Podmiot1?.DaneIdentyfikacyjne is not null)
             .Where(i => i.Invoice.Value.Podmiot1.DaneIdentyfikacyjne.NIP == taxIdentifier)
             .Select(i => i.Invoice.Value.Podmiot1)
             .FirstOrDefault();
 
-        if (p is null) return null;
+        if (subject is null) return null;
 
-        return new JpkPodmiot1
+        return new JPKPodmiot1
             {
                 OsobaNiefizyczna = new()
                 {
-                    NIP = p.DaneIdentyfikacyjne.NIP,
-                    PelnaNazwa = p.DaneIdentyfikacyjne.Nazwa,
-                    Email = p.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Email))?.Email,
-                    Telefon = p.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Telefon))?.Telefon
+                    NIP = subject.DaneIdentyfikacyjne.NIP,
+                    PelnaNazwa = subject.DaneIdentyfikacyjne.Nazwa,
+                    Email = subject.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Email))?.Email,
+                    Telefon = subject.DaneKontaktowe?.FirstOrDefault(k => !string.IsNullOrWhiteSpace(k.Telefon))?.Telefon
                 }
             };
     }
